@@ -1,0 +1,110 @@
+''' <summary>
+''' Lists commands from log lines; a header "#ID/TS-CRC" comes before each command.
+''' </summary>
+Public Class DataList
+    Dim inData() As String
+    Public Sub New(ByVal data() As String)
+        InitializeComponent()
+        inData = data
+    End Sub
+    Dim veta As ArrayList
+    ''' <summary>
+    ''' Pairs each header with the next line not starting with "#" and rechecks that line's CRC.
+    ''' </summary>
+    Private Sub DataList_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        For r As Integer = 0 To inData.Length - 1
+            Dim tmp As String = inData(r)
+            If tmp.Trim().Length > 0 Then
+                If Not (tmp.Trim().Substring(0, 2) = "##") Then
+                    If tmp.Trim().Substring(0, 1) = "#" Then
+                        ' Splits at the first dash only: "#12-ab-3" gives "#12" and "ab-3".
+                        Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
+                        Dim tryCnt As Boolean = True
+                        Dim tryCnt2 As Integer = 0
+                        Do While tryCnt
+                            r += 1
+                            Dim ins As String = inData(r)
+                            If Not (ins.Trim().Substring(0, 1) = "#") = True Then
+                                ' LF is removed before "@@" becomes CRLF, else the inserted line
+                                ' breaks would lose their LF.
+                                ins = ins.Replace(vbLf, "").Replace("@@", vbCrLf)
+                                Dim ff() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(ins)
+                                Dim crc As String = crcClass.CalcCRC(ff, CByte(ff.Length))
+                                ' Only the recomputed CRC is lowercased, so a stored uppercase CRC
+                                ' shows "!!".
+                                ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins, crc.ToLower(), CStr(IIf(crc.ToLower() <> val(1), "!!", "OK"))}))
+                                tryCnt = False
+                            Else
+                                ' One "#" line after a header is skipped; at a second, r steps
+                                ' back so the outer loop reads it as a new header.
+                                If tryCnt2 = 0 Then
+                                    tryCnt2 += 1
+                                Else
+                                    r = r - 1
+                                    tryCnt = False
+                                End If
+                            End If
+                        Loop
+                    End If
+                End If
+            End If
+        Next
+    End Sub
+
+    Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
+        ListView1.BeginUpdate()
+        ListView1.Items.Clear()
+
+        If (TextBox1.Text.Trim().Length > 0) Then
+            For r As Integer = 0 To inData.Length - 1
+                Dim tmp As String = inData(r)
+                If tmp.Trim().Length > 0 Then
+                    If Not tmp.Trim().Substring(0, 2) = "##" Then
+                        If tmp.Trim().Substring(0, 1) = "#" Then
+                            Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
+                            r += 1
+                            Dim izm As String = inData(r)
+                            ' A match at index 0 does not list the entry.
+                            If (val(0).IndexOf(TextBox1.Text) > 0) Then
+                                ' Filtered rows leave the check columns empty.
+                                ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), izm}))
+                            End If
+                        End If
+                    End If
+                End If
+            Next
+        Else
+            For r As Integer = 0 To inData.Length - 1
+                Dim tmp As String = inData(r)
+                If tmp.Trim().Length > 0 Then
+                    If Not tmp.Trim().Substring(0, 2) = "##" Then
+                        If tmp.Trim().Substring(0, 1) = "#" Then
+                            Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
+                            Dim tryCnt As Boolean = True
+                            Do While tryCnt
+                                r += 1
+                                Dim ins As String = inData(r)
+                                ' Lines starting "###" before the command are skipped.
+                                If Not (ins.Substring(0, 3) = "###") Then
+                                    ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins}))
+                                    tryCnt = False
+                                End If
+                            Loop
+                        End If
+                    End If
+                End If
+            Next
+        End If
+
+        ListView1.EndUpdate()
+    End Sub
+
+    Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
+        ' Closes the form when it was shown with ShowDialog.
+        Me.DialogResult = Windows.Forms.DialogResult.Cancel
+    End Sub
+
+    Private Sub ListView1_SelectedIndexChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ListView1.SelectedIndexChanged
+
+    End Sub
+End Class

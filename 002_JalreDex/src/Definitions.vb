@@ -1,0 +1,53 @@
+Imports System.Xml
+Friend Class Definitions
+    ''' <summary>
+    ''' Returns two items, indexed by DefinitionStructure: the DEFINITION text, or the file path
+    ''' when that element is absent, and a list with one entry per Field.
+    ''' </summary>
+    Public Shared Function getDefinition(ByVal defFile As String) As ArrayList
+        Dim Pocet As String
+        Dim defItem As ArrayList
+        Dim defList As New ArrayList
+        pocet = defFile
+        Dim reader As XmlReader
+        Dim varList As New ArrayList
+        reader = New XmlTextReader(defFile)
+
+        While reader.Read()
+            Select Case reader.NodeType
+                Case XmlNodeType.Element
+                    Select Case reader.Name
+                        Case "DEFINITION"
+                            pocet = reader.ReadInnerXml.ToString
+                        Case "Field"
+                            defItem = New ArrayList
+                        Case "NAME"
+                            ' Values are added in document order, so DefinitionFieldStructure
+                            ' assumes NAME comes before TAG.
+                            defItem.Add(reader.ReadInnerXml.ToString)
+                        Case "TAG"
+                            defItem.Add(reader.ReadInnerXml.ToString)
+                    End Select
+                Case XmlNodeType.EndElement
+                    Select Case reader.Name
+                        Case "Field"
+                            defList.Add(defItem)
+
+                    End Select
+            End Select
+        End While
+
+        varList.Add(pocet)
+        varList.Add(defList)
+        Return varList
+    End Function
+    Enum DefinitionStructure As Integer
+        DefName
+        DefStuc
+    End Enum
+
+    Enum DefinitionFieldStructure As Integer
+        Name
+        Tag
+    End Enum
+End Class
