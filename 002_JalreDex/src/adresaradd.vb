@@ -53,11 +53,12 @@ Public Class adresaradd
                         ' With the designer's default NumericUpDown range of 0 to 100, a value
                         ' outside that range also throws here.
                         eSleva.Value = jedna.GetInt32(9)
-                        eCisloU.Text = jedna.GetValue(10).ToString()
-                        eTel.Text = jedna.GetValue(11).ToString()
-                        eTel2.Text = jedna.GetValue(12).ToString()
-                        eEmail.Text = jedna.GetValue(13).ToString()
-                        eDodaci.Text = jedna.GetValue(14).ToString()
+                        eKontOsoba.Text = jedna.GetValue(10).ToString()
+                        eCisloU.Text = jedna.GetValue(11).ToString()
+                        eTel.Text = jedna.GetValue(12).ToString()
+                        eTel2.Text = jedna.GetValue(13).ToString()
+                        eEmail.Text = jedna.GetValue(14).ToString()
+                        eDodaci.Text = jedna.GetValue(15).ToString()
                     End If
                     jedna.Close()
                 Catch ex As Exception
