@@ -204,7 +204,6 @@ Partial Class Form1
         Me.AdresářToolStripMenuItem.Name = "AdresářToolStripMenuItem"
         Me.AdresářToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
         Me.AdresářToolStripMenuItem.Text = "Adresář"
-        Me.AdresářToolStripMenuItem.Visible = False
         '
         'ToolStripMenuItem2
         '
@@ -217,14 +216,12 @@ Partial Class Form1
         Me.MěrnéJednotkyToolStripMenuItem.Name = "MěrnéJednotkyToolStripMenuItem"
         Me.MěrnéJednotkyToolStripMenuItem.Size = New System.Drawing.Size(163, 22)
         Me.MěrnéJednotkyToolStripMenuItem.Text = "Měrné jednotky"
-        Me.MěrnéJednotkyToolStripMenuItem.Visible = False
         '
         'VáhyToolStripMenuItem1
         '
         Me.VáhyToolStripMenuItem1.Name = "VáhyToolStripMenuItem1"
         Me.VáhyToolStripMenuItem1.Size = New System.Drawing.Size(163, 22)
         Me.VáhyToolStripMenuItem1.Text = "Váhy"
-        Me.VáhyToolStripMenuItem1.Visible = False
         '
         'NastaveníToolStripMenuItem
         '

@@ -189,6 +189,28 @@ Public Class adresar
         End If
     End Sub
 
+    Private Sub Button3_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button3.Click
+        If (ListView1.SelectedItems.Count > 0) Then
+            If MsgBox("Opravdu položku smazat ?", MsgBoxStyle.YesNo + MsgBoxStyle.Question, "Smazat") = MsgBoxResult.Yes Then
+                Try
+                    Dim conn As New OleDb.OleDbConnection(database.SqlConnStr)
+                    Dim cmd As New OleDb.OleDbCommand("delete from adresar where id=?", conn)
+                    cmd.Parameters.AddWithValue("?", CInt(ListView1.SelectedItems(0).SubItems(0).Text))
+                    conn.Open()
+                    cmd.ExecuteNonQuery()
+                    conn.Close()
+                    conn.Dispose()
+                Catch ex As Exception
+                    log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                    MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                End Try
+                LoadData()
+            End If
+        Else
+            MsgBox("Vyberte položku ze seznamu", MsgBoxStyle.Information, "Smazat")
+        End If
+    End Sub
+
     Private Sub ListView1_DoubleClick(ByVal sender As Object, ByVal e As System.EventArgs) Handles ListView1.DoubleClick
         If (isSelection) Then
             If (ListView1.SelectedItems.Count > 0) Then

@@ -500,8 +500,8 @@ Public Class artikly
 
             autoc.AddRange(m.ToArray)
             cil.AutoCompleteCustomSource = autoc
-            cil.Text = hodn
         End If
+        cil.Text = hodn
     End Sub
 
     Private Sub aTara_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles aTara.KeyPress
