@@ -110,9 +110,9 @@ Partial Public Class mainUI
                             ast.LabelText = Konfigurace.getKonf("baStitek")
                         End If
 
-                        ' GenerateEAN receives the price as it stands now; cena is recalculated
-                        ' from cenaz further down.
-                        ast.ean = GenerateEAN(ast.plu, ast.cena, ast.hmot, ast.typs)
+                        ' GenerateEAN takes the unit price cenaz; cena is recalculated from it
+                        ' further down.
+                        ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
                         ast.sarze = aSarze.Text
                         If chDatspo.Checked Then
                             ast.datspot = aDatum.Value
@@ -420,10 +420,10 @@ Vychod:
                         Catch ex As Exception
                             ast.cena = 0
                         End Try
-                        ' The carton label uses the carton totals and the kaStitek template. Here,
-                        ' unlike the item label, the price is computed before the EAN.
+                        ' The carton label uses the carton totals and the kaStitek template. The EAN,
+                        ' as on the item label, takes the unit price.
                         ast.LabelText = Konfigurace.getKonf("kaStitek")
-                        ast.ean = GenerateEAN(ast.plu, ast.cena, ast.hmot, ast.typs)
+                        ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
 
                         aStitky = New stitkyclass(ast)
                         aStitky.SaveToDB(ast)

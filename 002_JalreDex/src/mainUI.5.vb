@@ -114,8 +114,8 @@ Partial Public Class mainUI
             Else
                 ciS = css(0).PadLeft(2, "0") & css(1).PadRight(3, "0").Substring(0, 3)
             End If
-            ' Type 4 uses prefix 28, the same as type 3.
-            Dim eanS As String = "28" & plu.PadLeft(4, "0") & "0" & ciS
+            ' Type 4 uses prefix 29, as its name in the article form says.
+            Dim eanS As String = "29" & plu.PadLeft(4, "0") & "0" & ciS
             eanS = eanS & getEAN13ChekDigit(eanS)
 
             ean = eanS
@@ -358,7 +358,7 @@ Partial Public Class mainUI
                             aSt.cena = 0
                         End Try
                         aSt.LabelText = Konfigurace.getKonf("paStitek")
-                        aSt.ean = GenerateEAN(aSt.plu, aSt.cena, aSt.hmot, aSt.typs)
+                        aSt.ean = GenerateEAN(aSt.plu, aSt.cenaz, aSt.hmot, aSt.typs)
                         ' aStitky is replaced so that the reprint button prints this pallet label.
                         aStitky = New stitkyclass(aSt)
                         ' stitky works as a print queue. The label row is saved, all rows are read

@@ -25,12 +25,29 @@ Public Class Ui
             IO.File.Delete(IO.Path.Combine(Application.StartupPath, f))
         Next
         If consent Then Konfigurace.setKonf("souhlas", "True")
+        If IO.Directory.Exists(FastReport.Report.PrintFolder) Then IO.Directory.Delete(FastReport.Report.PrintFolder, True)
+        mainUI.selectedTB = Nothing
         timer.Start()
     End Sub
 
     Public Sub OnDialog(Of T As Form)(ByVal act As Action(Of T))
         actions.Enqueue(Sub(f) act(CType(f, T)))
     End Sub
+
+    ''' <summary>Lets the message loop run until the condition holds (at most ten seconds).</summary>
+    Public Shared Sub WaitFor(ByVal condition As Func(Of Boolean))
+        Dim limit = Now.AddSeconds(10)
+        While Not condition() AndAlso Now < limit
+            Application.DoEvents()
+            Threading.Thread.Sleep(20)
+        End While
+    End Sub
+
+    ''' <summary>What the report stand-in printed to the printer, or "" when nothing.</summary>
+    Public Shared Function Printed(ByVal printer As String) As String
+        Dim file = IO.Path.Combine(FastReport.Report.PrintFolder, printer & ".txt")
+        Return If(IO.File.Exists(file), IO.File.ReadAllText(file), "")
+    End Function
 
     Public Function Exec(ByVal sql As String) As Object
         Using c As New SqliteConnection("Data Source=" & DbPath)
