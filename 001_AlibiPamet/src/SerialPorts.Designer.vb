@@ -205,7 +205,6 @@ Partial Class SerialPorts
         '
         'Button1
         '
-        Me.Button1.Enabled = False
         Me.Button1.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.75!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(238, Byte))
         Me.Button1.Location = New System.Drawing.Point(613, 248)
         Me.Button1.Name = "Button1"
@@ -213,7 +212,6 @@ Partial Class SerialPorts
         Me.Button1.TabIndex = 4
         Me.Button1.Text = "Vypsat vše"
         Me.Button1.UseVisualStyleBackColor = True
-        Me.Button1.Visible = False
         '
         'Button2
         '

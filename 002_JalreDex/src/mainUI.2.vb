@@ -124,8 +124,8 @@ Partial Public Class mainUI
         If AlibiCheck Then
             Try
                 Dim dataToWrite As String
-                ' The hh format gives the 12-hour hour, so 14:05:09 is sent as 020509.
-                dataToWrite = Chr(7) & Chr(7) & "T" & Now.ToString("yyMMddhhmmss")
+                ' The clock goes as yyMMddHHmmss, the 24-hour time that the scale keeps.
+                dataToWrite = Chr(7) & Chr(7) & "T" & Now.ToString("yyMMddHHmmss")
                 SerialPort.Write(dataToWrite)
             Catch ex As Exception
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")

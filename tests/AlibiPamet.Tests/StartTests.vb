@@ -1,7 +1,5 @@
 Imports AlibiPamet
 
-<Assembly: CollectionBehavior(DisableTestParallelization:=True)>
-
 Public Class StartTests
     <Fact>
     Public Sub MainFormOpensWithCrcBlocksAndStoredFingerprint()

@@ -4,7 +4,7 @@ Public Class LabelTests
     Private Shared ReadOnly Template As String = IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "Data", "stitek.frx")
 
     ''' <summary>Starts the program with one group and one article (PLU 12, 99,5 Kč/kg, 10 days, tare 0,25), manual entry on.</summary>
-    Private Shared Function Start(ByVal ui As Ui, Optional ByVal eanType As Integer = 1, Optional ByVal printer As String = "") As mainUI
+    Friend Shared Function Start(ByVal ui As Ui, Optional ByVal eanType As Integer = 1, Optional ByVal printer As String = "") As mainUI
         ui.Exec("insert into skupiny (popis, barva) values ('Maso', '');" &
                 "insert into artikly (plu, intid, popis, stitek, eanpref, ean, cena, mj, koefmj, mjz, trvanlivost, slozeni, poznamka1, poznamka2, poznamka3, kalib, kalibhm, vbaleni, barva, ids, sarze, sarzepevna, narozeno, vykrmeno, porazeno, atara, tiskarna) " &
                 "values ('12', '77', 'Kuře', '', " & eanType & ", '', 99.5, 'kg', 1, 'kg', 10, '', '', '', '', 0, 0, 0, '', 1, 'S1', 0, 'CZ', 'SK', 'AT', 0.25, '" & printer & "');" &
@@ -14,15 +14,15 @@ Public Class LabelTests
         Return f.Panel1.Controls.OfType(Of mainUI)().Single()
     End Function
 
-    Private Shared Sub Choose(ByVal p As mainUI)
+    Friend Shared Sub Choose(ByVal p As mainUI)
         CType(p.StatusPanel.Controls(0), Button).PerformClick()
         CType(p.StatusPanel.Controls(0), Button).PerformClick()
     End Sub
 
-    Private Shared Sub PrintItem(ByVal p As mainUI, ByVal gross As String)
+    Friend Shared Sub PrintItem(ByVal p As mainUI, ByVal gross As String)
         p.hmotnost.Text = gross
         p.Button1.PerformClick()
-        Ui.WaitFor(Function() p.PanelButts.Enabled)
+        Modals.WaitFor(Function() p.PanelButts.Enabled)
     End Sub
 
     <Fact>

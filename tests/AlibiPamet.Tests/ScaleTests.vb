@@ -1,0 +1,99 @@
+Imports System.Text
+Imports AlibiPamet
+
+''' <summary>AlibiPamet against the stand-in scale at the far end of its port.</summary>
+Public Class ScaleTests
+    Private Shared Function Crc(ByVal text As String) As String
+        Return crcClass.CalcCRC(Encoding.ASCII.GetBytes(text), CByte(text.Length)).ToLower()
+    End Function
+
+    ''' <summary>Records 1 and 150 as the scale stored them, and record 2 whose text was changed afterwards.</summary>
+    Private Shared Function Start(ByVal m As Modals, ByVal ParamArray settings() As String) As SerialPorts
+        m.Scale(settings)
+        IO.File.WriteAllLines(IO.Path.Combine(m.ScaleDir, "alibi.txt"), {
+            "1" & vbTab & "261215101500" & vbTab & Crc("ST,   1.250kg") & vbTab & "ST,   1.250kg",
+            "2" & vbTab & "261215101600" & vbTab & Crc("ST,   2.500kg") & vbTab & "ST,   9.999kg",
+            "150" & vbTab & "261215101700" & vbTab & Crc("ST,   0.500kg") & vbTab & "ST,   0.500kg"})
+        Dim form As New SerialPorts()
+        form.Show()
+        If form.SP.Items.Count = 0 Then form.SP.Items.Add("/dev/ttyS0")
+        form.SP.SelectedIndex = 0
+        form.OpenButt.PerformClick()
+        Return form
+    End Function
+
+    ''' <summary>Clicks a read button and returns the rows of the records list that opens, then closes it.</summary>
+    Private Shared Function Read(ByVal m As Modals, ByVal button As Button) As String()
+        Dim rows As String() = Nothing
+        m.OnDialog(Of DataList)(Sub(d)
+                                    rows = d.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text.Trim()))).ToArray()
+                                    d.Button2.PerformClick()
+                                End Sub)
+        button.PerformClick()
+        Modals.WaitFor(Function() rows IsNot Nothing)
+        Return rows
+    End Function
+
+    <Fact>
+    Public Sub OpenSendsClockAndCloseStopsReading()
+        Using m As New Modals(), form = Start(m, "protocol=3", "clock=-86400")
+            Modals.WaitFor(Function() Not IO.File.ReadAllText(IO.Path.Combine(m.ScaleDir, "scale.txt")).Contains("clock=-86400"))
+            Dim clock = IO.File.ReadAllLines(IO.Path.Combine(m.ScaleDir, "scale.txt")).Single(Function(l) l.StartsWith("clock=")).Substring(6)
+            Assert.InRange(Double.Parse(clock, Globalization.CultureInfo.InvariantCulture), -5, 5)
+            Assert.True(form.Panel2.Enabled)
+            form.CloseButt.PerformClick()
+            Assert.False(form.Panel2.Enabled)
+            Assert.True(form.OpenButt.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub LastBlockListsRecordsAndMarksChangedText()
+        Using m As New Modals(), form = Start(m, "protocol=3")
+            Assert.Equal({"#1/261215101500|" & Crc("ST,   1.250kg") & "|ST,   1.250kg|" & Crc("ST,   1.250kg") & "|OK",
+                          "#2/261215101600|" & Crc("ST,   2.500kg") & "|ST,   9.999kg|" & Crc("ST,   9.999kg") & "|!!"}, Read(m, form.Button2))
+            Assert.False(Application.OpenForms.OfType(Of Reading)().Any())
+            Assert.True(form.Panel2.Enabled)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChosenBlockListsItsRecords()
+        Using m As New Modals(), form = Start(m, "protocol=3")
+            form.idBlok.SelectedIndex = 1
+            Assert.Equal({"#150/261215101700"}, Read(m, form.Button3).Select(Function(r) r.Split("|"c)(0)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FastReadListsWholeMemoryAndReturnsTo9600()
+        Using m As New Modals(), form = Start(m, "protocol=3")
+            Assert.Equal({"OK", "!!", "OK"}, Read(m, form.Button1).Select(Function(r) r.Split("|"c)(4)))
+            Dim port As Object = GetType(SerialPorts).GetProperty("ComPort", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+            Assert.Equal(9600, port.BaudRate)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub TextOutsideAReadShowsInOutput()
+        Using m As New Modals(), form = Start(m, "protocol=1", "weight=2.5", "stable=0")
+            Modals.WaitFor(Function() form.output.Text.Contains("US,GS,01,   2.500 kg"))
+            Assert.Contains("US,GS,01,   2.500 kg", form.output.Text)
+            form.CloseButt.PerformClick()
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FilterListsRecordsWhoseIdHoldsTheText()
+        Dim lines = ("#12/261215101500-abcd" & vbCrLf & "ST,   1.250kg" & vbCrLf & "#3/261215101600-abcd" & vbCrLf & "ST,   2.500kg" & vbCrLf & "##END" & vbCrLf).Split(vbCr)
+        Using list As New DataList(lines)
+            list.Show()
+            list.TextBox1.Text = "3/"
+            list.Button1.PerformClick()
+            Assert.Equal({"#3/261215101600"}, list.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text.Trim()))
+            list.TextBox1.Text = ""
+            list.Button1.PerformClick()
+            Assert.Equal(2, list.ListView1.Items.Count)
+        End Using
+    End Sub
+End Class
