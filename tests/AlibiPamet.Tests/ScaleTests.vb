@@ -84,6 +84,36 @@ Public Class ScaleTests
     End Sub
 
     <Fact>
+    Public Sub WeighingStoredByScaleIsListedOk()
+        Using m As New Modals(), form = Start(m, "protocol=3", "weight=3.5")
+            Dim port As Object = GetType(SerialPorts).GetProperty("ComPort", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).GetValue(form)
+            port.Write(ChrW(7) & "R" & vbCrLf)
+            Modals.WaitFor(Function() form.output.Text.Contains("#151-"))
+            form.idBlok.SelectedIndex = 1
+            Assert.Equal({"OK", "OK"}, Read(m, form.Button3).Select(Function(r) r.Split("|"c)(4)))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ChangedProgramIsRefused()
+        Dim config = IO.Path.Combine(IO.Path.GetTempPath(), Guid.NewGuid().ToString())
+        Dim cry = IO.Path.Combine(config, "AlibiPamet", "AlibiPamet", GetType(SerialPorts).Assembly.GetName().Version.ToString(), "app.cry")
+        IO.Directory.CreateDirectory(IO.Path.GetDirectoryName(cry))
+        IO.File.WriteAllText(cry, Convert.ToBase64String(Encoding.UTF8.GetBytes("00000000")))
+        Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AlibiPamet.exe") & """") With {.UseShellExecute = False}
+        start.EnvironmentVariables("XDG_CONFIG_HOME") = config
+        Using program = Process.Start(start), answer = Process.Start("xdotool", "search --sync --name ^Chyba$ key Return")
+            Try
+                Assert.True(answer.WaitForExit(20000))
+                Assert.True(program.WaitForExit(20000))
+            Finally
+                If Not program.HasExited Then program.Kill()
+                If Not answer.HasExited Then answer.Kill()
+            End Try
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub FilterListsRecordsWhoseIdHoldsTheText()
         Dim lines = ("#12/261215101500-abcd" & vbCrLf & "ST,   1.250kg" & vbCrLf & "#3/261215101600-abcd" & vbCrLf & "ST,   2.500kg" & vbCrLf & "##END" & vbCrLf).Split(vbCr)
         Using list As New DataList(lines)
