@@ -102,7 +102,7 @@ Public Class ScaleTests
         IO.File.WriteAllText(cry, Convert.ToBase64String(Encoding.UTF8.GetBytes("00000000")))
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AlibiPamet.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("XDG_CONFIG_HOME") = config
-        Using program = Process.Start(start), answer = Process.Start("xdotool", "search --sync --name ^Chyba$ key Return")
+        Using program = Process.Start(start), answer = Process.Start("xdotool", "search --sync --name ^Chyba$ windowfocus key Return")
             Try
                 Assert.True(answer.WaitForExit(20000))
                 Assert.True(program.WaitForExit(20000))
