@@ -13,7 +13,6 @@ Namespace Global.System.Data.OleDb
     End Enum
 
     Public Class OleDbParameter
-        Public ParameterName As String
         Public Value As Object
         Public OleDbType As OleDbType
     End Class
@@ -22,7 +21,7 @@ Namespace Global.System.Data.OleDb
         Inherits List(Of OleDbParameter)
 
         Public Function AddWithValue(ByVal name As String, ByVal value As Object) As OleDbParameter
-            Dim p As New OleDbParameter With {.ParameterName = name, .Value = value}
+            Dim p As New OleDbParameter With {.Value = value}
             Add(p)
             Return p
         End Function

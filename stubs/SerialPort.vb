@@ -165,14 +165,21 @@ Namespace Global.System.IO.Ports
             End Get
         End Property
 
+        Private Shared lastState As Dictionary(Of String, String)
+
+        ''' <summary>The state file; one caught while being written (empty or with a number cut off) gives the state read before.</summary>
         Private Shared Function State() As Dictionary(Of String, String)
             Dim values As New Dictionary(Of String, String) From {{"protocol", "0"}, {"weight", "0"}, {"stable", "1"}, {"tare", "0"}, {"zero", "0"}, {"clock", "0"}}
             If IO.File.Exists(StateFile) Then
-                For Each line In IO.File.ReadAllLines(StateFile)
+                Dim lines = IO.File.ReadAllLines(StateFile)
+                For Each line In lines
                     Dim kv = line.Split({"="c}, 2)
                     If kv.Length = 2 Then values(kv(0).Trim().ToLowerInvariant()) = kv(1).Trim()
                 Next
+                Dim n As Double
+                If lastState IsNot Nothing AndAlso (lines.Length = 0 OrElse {"weight", "tare", "zero", "clock"}.Any(Function(k) Not Double.TryParse(values(k).Replace(",", "."), NumberStyles.Float, CultureInfo.InvariantCulture, n))) Then Return lastState
             End If
+            lastState = values
             Return values
         End Function
 

@@ -102,13 +102,16 @@ Public Class ScaleTests
         IO.File.WriteAllText(cry, Convert.ToBase64String(Encoding.UTF8.GetBytes("00000000")))
         Dim start As New ProcessStartInfo("mono", """" & IO.Path.Combine(AppDomain.CurrentDomain.BaseDirectory, "AlibiPamet.exe") & """") With {.UseShellExecute = False}
         start.EnvironmentVariables("XDG_CONFIG_HOME") = config
-        Using program = Process.Start(start), answer = Process.Start("xdotool", "search --sync --name ^Chyba$ windowfocus key Return")
+        Using program = Process.Start(start)
             Try
-                Assert.True(answer.WaitForExit(20000))
-                Assert.True(program.WaitForExit(20000))
+                ' The program ends only once its message box is answered; Return is sent until it has ended.
+                Dim limit = Now.AddSeconds(30)
+                While Not program.WaitForExit(500) AndAlso Now < limit
+                    Process.Start("xdotool", "search --name ^Chyba$ windowfocus key Return").WaitForExit(5000)
+                End While
+                Assert.True(program.HasExited)
             Finally
                 If Not program.HasExited Then program.Kill()
-                If Not answer.HasExited Then answer.Kill()
             End Try
         End Using
     End Sub
