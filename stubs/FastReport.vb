@@ -88,6 +88,9 @@ Namespace Global.FastReport
             Next
             Using f As New Form With {.Text = "Report designer (stand-in)", .Width = 400, .Height = 500}
                 f.Controls.Add(New TextBox With {.Multiline = True, .ReadOnly = True, .ScrollBars = ScrollBars.Vertical, .Dock = DockStyle.Fill, .Text = text.ToString()})
+                Dim closeButton As New Button With {.Text = "Close", .Dock = DockStyle.Bottom, .DialogResult = DialogResult.Cancel}
+                f.Controls.Add(closeButton)
+                f.CancelButton = closeButton
                 f.ShowDialog()
             End Using
         End Sub

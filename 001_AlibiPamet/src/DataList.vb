@@ -64,8 +64,7 @@ Public Class DataList
                             Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
                             r += 1
                             Dim izm As String = inData(r)
-                            ' A match at index 0 does not list the entry.
-                            If (val(0).IndexOf(TextBox1.Text) > 0) Then
+                            If (val(0).IndexOf(TextBox1.Text) >= 0) Then
                                 ' Filtered rows leave the check columns empty.
                                 ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), izm}))
                             End If

@@ -30,6 +30,7 @@ Public Class artikly
         End If
         ' The on-screen keyboard types into plu until another listed box gets focus.
         selectedTB = plu
+        kb.defTextBox = plu
     End Sub
 
     Private Sub FillForm()
@@ -162,7 +163,7 @@ Public Class artikly
         If skupina.Items.Count = 0 Then
             MsgBox("Nadefinujte prosím nějaké skupiny", MsgBoxStyle.Critical, "Chyba")
             DialogResult = Windows.Forms.DialogResult.Abort
-            Me.Dispose()
+            Exit Sub
         End If
         Dim m As New List(Of String)
         Dim autoc As New AutoCompleteStringCollection

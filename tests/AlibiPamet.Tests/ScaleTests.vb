@@ -118,15 +118,23 @@ Public Class ScaleTests
 
     <Fact>
     Public Sub FilterListsRecordsWhoseIdHoldsTheText()
-        Dim lines = ("#12/261215101500-abcd" & vbCrLf & "ST,   1.250kg" & vbCrLf & "#3/261215101600-abcd" & vbCrLf & "ST,   2.500kg" & vbCrLf & "##END" & vbCrLf).Split(vbCr)
-        Using list As New DataList(lines)
-            list.Show()
-            list.TextBox1.Text = "3/"
-            list.Button1.PerformClick()
-            Assert.Equal({"#3/261215101600"}, list.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text.Trim()))
-            list.TextBox1.Text = ""
-            list.Button1.PerformClick()
-            Assert.Equal(2, list.ListView1.Items.Count)
+        Using m As New Modals(), form = Start(m, "protocol=3")
+            Dim found As New List(Of String), all = -1
+            m.OnDialog(Of DataList)(Sub(d)
+                                        For Each search As String In {"#1", "2/"}
+                                            d.TextBox1.Text = search
+                                            d.Button1.PerformClick()
+                                            found.AddRange(d.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) i.Text.Trim()))
+                                        Next
+                                        d.TextBox1.Text = ""
+                                        d.Button1.PerformClick()
+                                        all = d.ListView1.Items.Count
+                                        d.Button2.PerformClick()
+                                    End Sub)
+            form.Button2.PerformClick()
+            Modals.WaitFor(Function() all >= 0)
+            Assert.Equal({"#1/261215101500", "#2/261215101600"}, found)
+            Assert.Equal(2, all)
         End Using
     End Sub
 End Class

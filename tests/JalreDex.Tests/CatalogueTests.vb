@@ -29,12 +29,15 @@ Public Class CatalogueTests
         Using ui As New Ui(), f As New Form1()
             f.Show()
             ui.Answer = DialogResult.OK
+            Dim listOpen = False
             ui.OnDialog(Of cenik)(Sub(c)
                 c.Button2.PerformClick()
+                listOpen = c.Visible
                 c.Button4.PerformClick()
             End Sub)
             f.CeníkToolStripMenuItem.PerformClick()
             Assert.Equal({"Nadefinujte prosím nějaké skupiny"}, ui.Messages)
+            Assert.True(listOpen)
 
             ui.Messages.Clear()
             ui.Answer = DialogResult.Yes
@@ -73,6 +76,41 @@ Public Class CatalogueTests
             Assert.Equal("1234|Kuře|Drůbež|99,5|14|S1|CZ|0,25|" & printer & "|/tmp/a.frx", loaded)
             Assert.Equal("1234|77|Kuře celé|Drůbež|99,5|kg", listed)
             Assert.Equal(0L, ui.Exec("select count(*) from artikly"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub KeyboardTypesIntoPluBeforeAnyBoxIsEntered()
+        Using ui As New Ui(), f As New Form1()
+            f.Show()
+            ui.Exec("insert into skupiny (popis) values ('Maso')")
+            Dim typed As String = Nothing
+            ui.OnDialog(Of cenik)(Sub(c)
+                c.Button2.PerformClick()
+                c.Button4.PerformClick()
+            End Sub)
+            ui.OnDialog(Of artikly)(Sub(a)
+                a.Button2.PerformClick()
+                Application.OpenForms.OfType(Of klavesnice)().Single().Controls.OfType(Of Button)().First(Function(b) b.Text = "7").PerformClick()
+                typed = a.plu.Text
+                a.Button4.PerformClick()
+            End Sub)
+            f.CeníkToolStripMenuItem.PerformClick()
+            Assert.Equal("7", typed)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ListsClosedWithKonecGiveTheMainWindowBack()
+        Using ui As New Ui(), f As New Form1()
+            f.Show()
+            ui.OnDialog(Of cenik)(Sub(c) c.Button4.PerformClick())
+            f.CeníkToolStripMenuItem.PerformClick()
+            ui.OnDialog(Of adresar)(Sub(a) a.Button4.PerformClick())
+            f.AdresářToolStripMenuItem.PerformClick()
+            ui.OnDialog(Of MeasureUnitsForm)(Sub(m) m.Button4.PerformClick())
+            f.MěrnéJednotkyToolStripMenuItem.PerformClick()
+            Assert.True(f.Enabled)
         End Using
     End Sub
 

@@ -20,15 +20,18 @@ Public Class SettingsTests
                 Assert.Equal({"Firma s.r.o.", "3", "3", "115200", "False", "True", "0", "/tmp/b.frx", printers.Last()},
                              {s.cFIRMA.Text, CStr(s.PortNo.Value), CStr(s.Proto.SelectedIndex), s.ComSpeed.Text, CStr(s.ChRVstup.Checked),
                               CStr(s.WriteAlibi.Checked), s.autoMin.Text, s.bastitek.Text, s.paPrinter.Text})
-                Dim designer As String = Nothing
+                Dim designer As String = Nothing, closedByButton = False
                 ui.OnDialog(Of Form)(Sub(d) d.DialogResult = DialogResult.Cancel)
                 ui.OnDialog(Of Form)(Sub(d)
                                          designer = d.Controls(0).Text
+                                         d.CancelButton?.PerformClick()
+                                         closedByButton = d.DialogResult = DialogResult.Cancel
                                          d.Close()
                                      End Sub)
                 CType(s.MyButton1.Parent.Parent, TabControl).SelectedTab = CType(s.MyButton1.Parent, TabPage)
                 s.MyButton1.PerformClick()
                 Assert.Contains("[stitky.hmot]", designer)
+                Assert.True(closedByButton)
             End Using
         End Using
     End Sub
