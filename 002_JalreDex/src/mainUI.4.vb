@@ -24,6 +24,9 @@ Partial Public Class mainUI
     Private Sub MySkupButtClick(ByVal sender As Object, ByVal e As System.EventArgs)
         PolozkaName.Text = "Vyberte položku"
         aIDSku = sender.tag
+        aPage = 0
+        bBack.Enabled = False
+        ForwardButton.Enabled = False
         createButtons(sender.tag, "")
         AddButttonPage(aPage)
         If buttonpages.Count > 1 Then
@@ -112,16 +115,18 @@ Partial Public Class mainUI
 
                         ' GenerateEAN takes the unit price cenaz; cena is recalculated from it
                         ' further down.
-                        ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
+                        If ast.typs <> 0 Then ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
                         ast.sarze = aSarze.Text
                         If chDatspo.Checked Then
                             ast.datspot = aDatum.Value
                             If ast.trvanlivost <> 0 Then
                                 ' datu is set trvanlivost days before the use-by date: day 20 with
-                                ' 10 gives day 10. It is left untouched when trvanlivost is 0 or
-                                ' the date box is unchecked.
+                                ' 10 gives day 10. It is left untouched when trvanlivost is 0.
                                 ast.datu = aDatum.Value.AddDays(ast.trvanlivost * -1)
                             End If
+                        Else
+                            ast.datu = aDatum.Value
+                            ast.datspot = aDatum.Value.AddDays(ast.trvanlivost)
                         End If
                         ast.narozeno = aNarozeno.Text
                         ast.vykrmeno = Fattened.Text
@@ -423,7 +428,7 @@ Vychod:
                         ' The carton label uses the carton totals and the kaStitek template. The EAN,
                         ' as on the item label, takes the unit price.
                         ast.LabelText = Konfigurace.getKonf("kaStitek")
-                        ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
+                        If ast.typs <> 0 Then ast.ean = GenerateEAN(ast.plu, ast.cenaz, ast.hmot, ast.typs)
 
                         aStitky = New stitkyclass(ast)
                         aStitky.SaveToDB(ast)
@@ -514,12 +519,12 @@ Vychod:
         Keyboard.defTextBox = CType(sender, TextBox)
 
     End Sub
-    Private Sub tara_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.TextChanged
+    Private Sub tara_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.TextChanged, hmotnost.TextChanged
         If IsNumeric(Tare.Text.Replace(".", ",")) And IsNumeric(hmotnost.Text.Replace(".", ",")) Then
             hmnetto.Text = CDbl(hmotnost.Text.Replace(".", ",")) - CDbl(Tare.Text.Replace(".", ","))
         End If
         ' Writing "0" raises TextChanged again, and that second pass recomputes the net weight.
-        If Tare.Text.Trim = "" Then
+        If Tare.Text.Trim = "" And sender Is Tare Then
             Tare.Text = "0"
         End If
         If Tare.Text.Length = 0 Then
@@ -531,6 +536,7 @@ Vychod:
         PolozkaName.Text = "Vyberte skupinu"
         hledej.Text = ""
         aIDSku = -1
+        aPage = 0
         createSkupButtons()
         AddButttonPage(aPage)
         ForwardButton.Enabled = False

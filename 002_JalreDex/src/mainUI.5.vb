@@ -358,7 +358,7 @@ Partial Public Class mainUI
                             aSt.cena = 0
                         End Try
                         aSt.LabelText = Konfigurace.getKonf("paStitek")
-                        aSt.ean = GenerateEAN(aSt.plu, aSt.cenaz, aSt.hmot, aSt.typs)
+                        If aSt.typs <> 0 Then aSt.ean = GenerateEAN(aSt.plu, aSt.cenaz, aSt.hmot, aSt.typs)
                         ' aStitky is replaced so that the reprint button prints this pallet label.
                         aStitky = New stitkyclass(aSt)
                         ' stitky works as a print queue. The label row is saved, all rows are read
@@ -417,7 +417,7 @@ Partial Public Class mainUI
         If Not noError Then
             MsgBox(MessageLabel.Text, MsgBoxStyle.Critical, "Chyba")
         Else
-            If aStitky Is Nothing Then
+            If aStitky Is Nothing OrElse aStitky.printID.Count = 0 Then
                 MsgBox("Nebyl tištěn žádný štítek", MsgBoxStyle.Information, "Opakovat tisk")
             Else
 
@@ -482,6 +482,9 @@ Partial Public Class mainUI
             GroupButton.Enabled = True
         Else
             ' With an empty search, the group buttons come back and GroupButton is disabled.
+            aPage = 0
+            bBack.Enabled = False
+            ForwardButton.Enabled = False
             createSkupButtons()
             AddButttonPage(aPage)
             If buttonpages.Count > 1 Then
@@ -516,11 +519,6 @@ Partial Public Class mainUI
         If aPage <> buttonpages.Count Then
             aPage += 1
             bBack.Enabled = True
-            If aIDSku > 0 Then
-                createButtons(aIDSku, "")
-            Else
-                createButtons(-1, "")
-            End If
             AddButttonPage(aPage)
         End If
         If aPage = buttonpages.Count - 1 Then
@@ -533,11 +531,6 @@ Partial Public Class mainUI
         If aPage <> 0 Then
             aPage -= 1
             ForwardButton.Enabled = True
-            If aIDSku > 0 Then
-                createButtons(aIDSku, "")
-            Else
-                createButtons(-1, "")
-            End If
             AddButttonPage(aPage)
         End If
         If aPage = 0 Then

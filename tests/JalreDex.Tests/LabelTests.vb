@@ -76,8 +76,10 @@ Public Class LabelTests
         Using ui As New Ui()
             Dim p = Start(ui)
             p.Button6.PerformClick()
-            Assert.Equal({"Nebyl tištěn žádný štítek"}, ui.Messages)
             Choose(p)
+            p.Button6.PerformClick()
+            Assert.Equal({"Nebyl tištěn žádný štítek", "Nebyl tištěn žádný štítek"}, ui.Messages)
+            Assert.Equal(0L, ui.Exec("select count(*) from stitky"))
             PrintItem(p, "1,5")
             p.Button6.PerformClick()
             Dim labels = ui.Printed("default").Split({"----" & vbLf}, StringSplitOptions.RemoveEmptyEntries)
@@ -155,7 +157,97 @@ Public Class LabelTests
             p.chDatspo.Checked = True
             PrintItem(p, "1")
             Assert.Contains("Datum: " & Now.Date.AddDays(10).ToString() & "  Spotřebujte do: " & Now.Date.AddDays(20).ToString(), ui.Printed("default"))
+            p.chDatspo.Checked = False
+            PrintItem(p, "1")
+            Assert.Contains("Datum: " & Now.Date.AddDays(20).ToString() & "  Spotřebujte do: " & Now.Date.AddDays(30).ToString(), ui.Printed("default"))
             Assert.Equal(Drawing.Color.Red, p.aDatum.CalendarMonthBackground)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub GroupsShownAgainFromPage2StartAtPage1()
+        Using ui As New Ui()
+            Dim p = Start(ui)
+            For i = 1 To 40
+                ui.Exec("insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (100 + i) & "', '', 'A" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
+            Next
+            Dim shown As New List(Of String)
+            For Each back As Button In {p.GroupButton, p.bSearch}
+                CType(p.StatusPanel.Controls(0), Button).PerformClick()
+                p.ForwardButton.PerformClick()
+                back.PerformClick()
+                shown.Add(p.lNadpis.Text & "|" & p.bBack.Enabled & "|" & p.StatusPanel.Controls(0).Text)
+            Next
+            Assert.Empty(ui.Messages)
+            Assert.Equal({"Sortiment strana 1 z 1|False|Maso", "Sortiment strana 1 z 1|False|Maso"}, shown)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ForwardAndBackPageThroughGroupsAndMatches()
+        Using ui As New Ui()
+            Dim p = Start(ui)
+            For i = 1 To 40
+                ui.Exec("insert into skupiny (popis, barva) values ('G" & i & "', '');" &
+                        "insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (100 + i) & "', 'S" & i & "', 'S" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1);" &
+                        "insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (200 + i) & "', '', 'N" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
+            Next
+            Dim texts = Function() p.StatusPanel.Controls.Cast(Of Control)().Select(Function(b) b.Text.Substring(0, 1)).Distinct()
+            p.bSearch.PerformClick()
+            p.ForwardButton.PerformClick()
+            Assert.Equal({"G"}, texts())
+            p.bBack.PerformClick()
+            Assert.Equal("Maso", p.StatusPanel.Controls(0).Text)
+            p.ForwardButton.PerformClick()
+            CType(p.StatusPanel.Controls(0), Button).PerformClick()
+            Assert.Equal("Sortiment strana 1 z 1", p.lNadpis.Text)
+            p.hledej.Text = "S"
+            p.bSearch.PerformClick()
+            p.ForwardButton.PerformClick()
+            Assert.Equal({"S"}, texts())
+            p.bBack.PerformClick()
+            Assert.Equal({"S"}, texts())
+            Assert.Empty(ui.Messages)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub NetFollowsTypedGross()
+        Using ui As New Ui()
+            Dim p = Start(ui)
+            Choose(p)
+            p.hmotnost.Text = "1,5"
+            Assert.Equal("1,25", p.hmnetto.Text)
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub OwnEanIsKeptOnItemCartonAndPallet()
+        Using ui As New Ui()
+            Dim p = Start(ui, eanType:=0)
+            ui.Exec("update artikly set ean = '8594001234567'")
+            Choose(p)
+            PrintItem(p, "1,5")
+            p.Button2.PerformClick()
+            PrintItem(p, "1,5")
+            p.Button3.PerformClick()
+            Assert.Equal(3, ui.Printed("default").Split({"EAN: 8594001234567" & vbLf}, StringSplitOptions.None).Length - 1)
+            Assert.Contains("EAN: 8594001234567" & vbLf, ui.Printed("Karton"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub QueuedLabelsKeepDecimals()
+        Using ui As New Ui()
+            Dim p = Start(ui)
+            ui.Exec("insert into config (cid, cval) values ('baPrinter', 'missing/printer')")
+            Choose(p)
+            PrintItem(p, "2,25")
+            ui.Exec("delete from config where cid = 'baPrinter'")
+            PrintItem(p, "1,5")
+            Dim labels = ui.Printed("default")
+            Assert.Contains("Netto: 2 kg", labels)
+            Assert.Contains("Netto: 1,25 kg", labels)
         End Using
     End Sub
 

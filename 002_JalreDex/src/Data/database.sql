@@ -2,6 +2,7 @@
 -- The build runs this script once to make Data/database.mdb beside the program.
 -- Column order matters: the program reads rows of SELECT * by position.
 -- Numbers with decimals are NUMBER: a value typed with a decimal comma stays as written and is read back in the current culture, as Jet reads it.
+-- stitky, the label queue, gets only numbers: REAL, so that every row reads back as a number with decimals.
 CREATE TABLE config (cid TEXT COLLATE NOCASE, cval TEXT COLLATE NOCASE);
 CREATE TABLE skupiny (ids INTEGER PRIMARY KEY AUTOINCREMENT, popis TEXT COLLATE NOCASE, barva TEXT COLLATE NOCASE);
 CREATE TABLE artikly (id INTEGER PRIMARY KEY AUTOINCREMENT, plu TEXT COLLATE NOCASE, intid TEXT COLLATE NOCASE,
@@ -12,9 +13,9 @@ CREATE TABLE artikly (id INTEGER PRIMARY KEY AUTOINCREMENT, plu TEXT COLLATE NOC
   narozeno TEXT COLLATE NOCASE, vykrmeno TEXT COLLATE NOCASE, porazeno TEXT COLLATE NOCASE, atara NUMBER,
   tiskarna TEXT COLLATE NOCASE);
 CREATE TABLE stitky (id INTEGER PRIMARY KEY AUTOINCREMENT, datu DATETIME, stitek TEXT COLLATE NOCASE,
-  plu TEXT COLLATE NOCASE, eanpref INTEGER, ean TEXT COLLATE NOCASE, popis TEXT COLLATE NOCASE, cena NUMBER,
-  cenaz NUMBER, mj TEXT COLLATE NOCASE, mjz TEXT COLLATE NOCASE, koefmj NUMBER, trvanlivost INTEGER, datspot DATETIME,
-  hmot NUMBER, mnoz NUMBER, slozeni TEXT COLLATE NOCASE, poznamka1 TEXT COLLATE NOCASE, poznamka2 TEXT COLLATE NOCASE,
+  plu TEXT COLLATE NOCASE, eanpref INTEGER, ean TEXT COLLATE NOCASE, popis TEXT COLLATE NOCASE, cena REAL,
+  cenaz REAL, mj TEXT COLLATE NOCASE, mjz TEXT COLLATE NOCASE, koefmj REAL, trvanlivost INTEGER, datspot DATETIME,
+  hmot REAL, mnoz REAL, slozeni TEXT COLLATE NOCASE, poznamka1 TEXT COLLATE NOCASE, poznamka2 TEXT COLLATE NOCASE,
   poznamka3 TEXT COLLATE NOCASE, tisteno DATETIME, firma TEXT COLLATE NOCASE, ico TEXT COLLATE NOCASE,
   dic TEXT COLLATE NOCASE, zapsano TEXT COLLATE NOCASE, adresa TEXT COLLATE NOCASE, typs INTEGER,
   intid TEXT COLLATE NOCASE, sarze TEXT COLLATE NOCASE, narozeno TEXT COLLATE NOCASE, vykrmeno TEXT COLLATE NOCASE,
