@@ -128,7 +128,7 @@ Public Class LabelTests
     End Sub
 
     <Fact>
-    Public Sub SearchAndPagingListArticles()
+    Public Sub SearchAndPagingListArticlesAndGroupsShownAgainStartAtPage1()
         Using ui As New Ui()
             Dim p = Start(ui)
             For i = 1 To 40
@@ -145,6 +145,15 @@ Public Class LabelTests
             Assert.NotEqual(first, p.StatusPanel.Controls(0).Text)
             p.bBack.PerformClick()
             Assert.Equal(first, p.StatusPanel.Controls(0).Text)
+            Dim shown As New List(Of String)
+            For Each back As Button In {p.GroupButton, p.bSearch}
+                p.ForwardButton.PerformClick()
+                back.PerformClick()
+                shown.Add(p.lNadpis.Text & "|" & p.bBack.Enabled & "|" & p.StatusPanel.Controls(0).Text)
+                CType(p.StatusPanel.Controls(0), Button).PerformClick()
+            Next
+            Assert.Empty(ui.Messages)
+            Assert.Equal({"Sortiment strana 1 z 1|False|Maso", "Sortiment strana 1 z 1|False|Maso"}, shown)
         End Using
     End Sub
 
@@ -161,25 +170,6 @@ Public Class LabelTests
             PrintItem(p, "1")
             Assert.Contains("Datum: " & Now.Date.AddDays(20).ToString() & "  Spotřebujte do: " & Now.Date.AddDays(30).ToString(), ui.Printed("default"))
             Assert.Equal(Drawing.Color.Red, p.aDatum.CalendarMonthBackground)
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub GroupsShownAgainFromPage2StartAtPage1()
-        Using ui As New Ui()
-            Dim p = Start(ui)
-            For i = 1 To 40
-                ui.Exec("insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (100 + i) & "', '', 'A" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
-            Next
-            Dim shown As New List(Of String)
-            For Each back As Button In {p.GroupButton, p.bSearch}
-                CType(p.StatusPanel.Controls(0), Button).PerformClick()
-                p.ForwardButton.PerformClick()
-                back.PerformClick()
-                shown.Add(p.lNadpis.Text & "|" & p.bBack.Enabled & "|" & p.StatusPanel.Controls(0).Text)
-            Next
-            Assert.Empty(ui.Messages)
-            Assert.Equal({"Sortiment strana 1 z 1|False|Maso", "Sortiment strana 1 z 1|False|Maso"}, shown)
         End Using
     End Sub
 
