@@ -14,6 +14,11 @@ Public Class LabelTests
         Return f.Panel1.Controls.OfType(Of mainUI)().Single()
     End Function
 
+    ''' <summary>Adds an article of group 1 at 1 Kč/kg.</summary>
+    Private Shared Sub AddArticle(ByVal ui As Ui, ByVal plu As Integer, ByVal intid As String, ByVal name As String)
+        ui.Exec("insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & plu & "', '" & intid & "', '" & name & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
+    End Sub
+
     Friend Shared Sub Choose(ByVal p As mainUI)
         CType(p.StatusPanel.Controls(0), Button).PerformClick()
         CType(p.StatusPanel.Controls(0), Button).PerformClick()
@@ -132,7 +137,7 @@ Public Class LabelTests
         Using ui As New Ui()
             Dim p = Start(ui)
             For i = 1 To 40
-                ui.Exec("insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (100 + i) & "', '', 'A" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
+                AddArticle(ui, 100 + i, "", "A" & i)
             Next
             p.hledej.Text = "77"
             p.bSearch.PerformClick()
@@ -178,9 +183,9 @@ Public Class LabelTests
         Using ui As New Ui()
             Dim p = Start(ui)
             For i = 1 To 40
-                ui.Exec("insert into skupiny (popis, barva) values ('G" & i & "', '');" &
-                        "insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (100 + i) & "', 'S" & i & "', 'S" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1);" &
-                        "insert into artikly (plu, intid, popis, eanpref, cena, mj, koefmj, mjz, trvanlivost, slozeni, barva, ids) values ('" & (200 + i) & "', '', 'N" & i & "', 1, 1, 'kg', 1, 'kg', 1, '', '', 1)")
+                ui.Exec("insert into skupiny (popis, barva) values ('G" & i & "', '')")
+                AddArticle(ui, 100 + i, "S" & i, "S" & i)
+                AddArticle(ui, 200 + i, "", "N" & i)
             Next
             Dim texts = Function() p.StatusPanel.Controls.Cast(Of Control)().Select(Function(b) b.Text.Substring(0, 1)).Distinct()
             p.bSearch.PerformClick()
