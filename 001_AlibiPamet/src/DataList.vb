@@ -15,21 +15,22 @@ Public Class DataList
         For r As Integer = 0 To inData.Length - 1
             Dim tmp As String = inData(r)
             If tmp.Trim().Length > 0 Then
-                If Not (tmp.Trim().Substring(0, 2) = "##") Then
-                    If tmp.Trim().Substring(0, 1) = "#" Then
+                If Not tmp.Trim().StartsWith("##") Then
+                    If tmp.Trim().StartsWith("#") Then
                         ' Splits at the first dash only: "#12-ab-3" gives "#12" and "ab-3".
                         Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
                         Dim tryCnt As Boolean = True
                         Dim tryCnt2 As Integer = 0
-                        Do While tryCnt
+                        ' A header on the last line, or followed only by "#" lines, lists nothing.
+                        Do While tryCnt And r < inData.Length - 1
                             r += 1
                             Dim ins As String = inData(r)
-                            If Not (ins.Trim().Substring(0, 1) = "#") = True Then
+                            If Not ins.Trim().StartsWith("#") Then
                                 ' LF is removed before "@@" becomes CRLF, else the inserted line
                                 ' breaks would lose their LF.
                                 ins = ins.Replace(vbLf, "").Replace("@@", vbCrLf)
                                 Dim ff() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(ins)
-                                Dim crc As String = crcClass.CalcCRC(ff, CByte(ff.Length))
+                                Dim crc As String = crcClass.CalcCRC(ff, ff.Length)
                                 ' Only the recomputed CRC is lowercased, so a stored uppercase CRC
                                 ' shows "!!".
                                 ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins, crc.ToLower(), CStr(IIf(crc.ToLower() <> val(1), "!!", "OK"))}))
@@ -59,10 +60,14 @@ Public Class DataList
             For r As Integer = 0 To inData.Length - 1
                 Dim tmp As String = inData(r)
                 If tmp.Trim().Length > 0 Then
-                    If Not tmp.Trim().Substring(0, 2) = "##" Then
-                        If tmp.Trim().Substring(0, 1) = "#" Then
+                    If Not tmp.Trim().StartsWith("##") Then
+                        If tmp.Trim().StartsWith("#") Then
                             Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
-                            r += 1
+                            ' "#" marker lines after the header are skipped, as on load.
+                            Do
+                                r += 1
+                            Loop While r < inData.Length - 1 AndAlso inData(r).Trim().StartsWith("#")
+                            If r >= inData.Length Then Exit For
                             Dim izm As String = inData(r)
                             If (val(0).IndexOf(TextBox1.Text) >= 0) Then
                                 ' Filtered rows leave the check columns empty.
@@ -76,15 +81,15 @@ Public Class DataList
             For r As Integer = 0 To inData.Length - 1
                 Dim tmp As String = inData(r)
                 If tmp.Trim().Length > 0 Then
-                    If Not tmp.Trim().Substring(0, 2) = "##" Then
-                        If tmp.Trim().Substring(0, 1) = "#" Then
+                    If Not tmp.Trim().StartsWith("##") Then
+                        If tmp.Trim().StartsWith("#") Then
                             Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
                             Dim tryCnt As Boolean = True
-                            Do While tryCnt
+                            Do While tryCnt And r < inData.Length - 1
                                 r += 1
                                 Dim ins As String = inData(r)
-                                ' Lines starting "###" before the command are skipped.
-                                If Not (ins.Substring(0, 3) = "###") Then
+                                ' "#" lines before the command are skipped, as on load.
+                                If Not ins.Trim().StartsWith("#") Then
                                     ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins}))
                                     tryCnt = False
                                 End If

@@ -207,12 +207,13 @@ Public Class SerialPorts
                 If (LogData.IndexOf("#EN") >= 0) Then
                     DataReader = False
                     ' DataReceived runs on a worker thread, so the form's controls are only
-                    ' touched through Invoke.
-                    Me.Invoke(New showDelegate(AddressOf showData))
+                    ' touched through BeginInvoke; this thread does not wait, as showData closes
+                    ' the port, and Close waits for this thread to end.
+                    Me.BeginInvoke(New showDelegate(AddressOf showData))
                 End If
             Else
                 ' Write our data to the output box using the LogText method.
-                Invoke(New LogDelegate(AddressOf LogText), data)
+                BeginInvoke(New LogDelegate(AddressOf LogText), data)
             End If
 
         Catch ex As Exception

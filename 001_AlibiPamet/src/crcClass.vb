@@ -2,7 +2,7 @@
 ''' CRC-16/CCITT (polynomial 0x1021, start 0xFFFF) that the scale puts on each alibi record.
 ''' </summary>
 Public Class crcClass
-    Public Shared Function CalcCRC(ByVal data() As Byte, ByVal length As Byte) As String
+    Public Shared Function CalcCRC(ByVal data() As Byte, ByVal length As Integer) As String
         Dim crc As Integer = &HFFFF
         For i As Integer = 0 To length - 1
             crc = crc Xor (CInt(data(i)) << 8)

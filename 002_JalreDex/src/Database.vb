@@ -27,7 +27,7 @@ Class database
                 connection.Open()
                 connection.Close()
             Catch exP As Exception
-                log.WriteLog(exP.Message & vbCr & vbCr & Environment.StackTrace)
+                log.WriteLog(exP.Message & vbCr & vbCr & exP.StackTrace)
                 MsgBox("Chyba připojení k databázi, prosím překontrolujte nastavení." & vbCrLf & vbCrLf & exP.Message, MsgBoxStyle.Critical, "Error")
                 result = False
             End Try

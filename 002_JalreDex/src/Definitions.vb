@@ -13,20 +13,23 @@ Friend Class Definitions
         Dim varList As New ArrayList
         reader = New XmlTextReader(defFile)
 
-        While reader.Read()
+        ' ReadInnerXml already moves the reader past the element, so the next Read is skipped.
+        Dim moved As Boolean = False
+        While moved OrElse reader.Read()
+            moved = False
             Select Case reader.NodeType
                 Case XmlNodeType.Element
                     Select Case reader.Name
                         Case "DEFINITION"
-                            pocet = reader.ReadInnerXml.ToString
+                            pocet = reader.ReadInnerXml.ToString : moved = True
                         Case "Field"
                             defItem = New ArrayList
                         Case "NAME"
                             ' Values are added in document order, so DefinitionFieldStructure
                             ' assumes NAME comes before TAG.
-                            defItem.Add(reader.ReadInnerXml.ToString)
+                            defItem.Add(reader.ReadInnerXml.ToString) : moved = True
                         Case "TAG"
-                            defItem.Add(reader.ReadInnerXml.ToString)
+                            defItem.Add(reader.ReadInnerXml.ToString) : moved = True
                     End Select
                 Case XmlNodeType.EndElement
                     Select Case reader.Name
@@ -36,6 +39,7 @@ Friend Class Definitions
                     End Select
             End Select
         End While
+        reader.Close()
 
         varList.Add(pocet)
         varList.Add(defList)

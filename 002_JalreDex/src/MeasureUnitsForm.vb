@@ -67,6 +67,7 @@ Public Class MeasureUnitsForm
                 Me.ListView1.EndUpdate()
                 DR.Close()
             Catch ex As Exception
+                Me.ListView1.EndUpdate()
                 WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
             End Try
@@ -140,8 +141,8 @@ Public Class MeasureUnitsForm
                 ' the parameter order counts.
                 command = "delete from mj where idmj=?"
 
+                Dim conn As New OleDbConnection(SqlConnStr)
                 Try
-                    Dim conn As New OleDbConnection(SqlConnStr)
                     conn.Open()
 
                     Dim trans As OleDbTransaction = conn.BeginTransaction(IsolationLevel.ReadCommitted)
@@ -156,6 +157,8 @@ Public Class MeasureUnitsForm
                 Catch ex As Exception
                     WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
                     MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                    ' Closing the connection rolls back the transaction.
+                    conn.Dispose()
                 End Try
                 ' Reloads even when the delete failed, so the list always shows the table's
                 ' current state.

@@ -157,12 +157,13 @@ Public Class SetUp
       Dim SqlDataSetCommand1 As New OleDb.OleDbDataAdapter("SELECT * FROM stitky", SqlConnection1)
       Dim UserDataSet1 As New DataSet()
       SqlDataSetCommand1.Fill(UserDataSet1, "stitky")
+      SqlConnection1.Dispose()
       report.RegisterData(UserDataSet1, "stitky")
       report.GetDataSource("stitky").Enabled = True
       report.Prepare(True)
       report.Design()
     Catch ex As Exception
-      log.WriteLog(ex.Message & Chr(13) & vbCr & Environment.StackTrace)
+      log.WriteLog(ex.Message & Chr(13) & vbCr & ex.StackTrace)
       MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
     End Try
   End Sub

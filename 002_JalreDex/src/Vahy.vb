@@ -38,6 +38,7 @@ Public Class Vahy
         reader.Close()
 
       Catch ex As Exception
+        ListView1.EndUpdate()
         log.WriteLog(ex.Message + vbCr + vbCr + Environment.StackTrace)
         MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
       End Try
@@ -94,9 +95,9 @@ Public Class Vahy
 
         sqlString = "delete from vahy where id=?"
 
+        Dim dbConnection As OleDbConnection = New OleDbConnection(database.ConnStr)
         Try
 
-          Dim dbConnection As OleDbConnection = New OleDbConnection(database.ConnStr)
 
           Dim SQLcommand As OleDbCommand = New OleDbCommand(sqlString, dbConnection)
           ' OleDb binds parameters to "?" by position, so the "@id" name plays no part in
@@ -109,6 +110,7 @@ Public Class Vahy
         Catch ex As Exception
           log.WriteLog(ex.Message + vbCr + vbCr + Environment.StackTrace)
           MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+          dbConnection.Dispose()
         End Try
 
         ' This runs even when the delete failed, so the list shows what the database holds.

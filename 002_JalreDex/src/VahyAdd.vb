@@ -130,8 +130,8 @@ Public Class VahyAdd
             Sql = "update vahy set popis=?,  comport=?, typp=? where id=?"
         End If
 
+        Dim ole_Conn As New OleDbConnection(database.SqlConnStr)
         Try
-            Dim ole_Conn As New OleDbConnection(database.SqlConnStr)
             Dim ole_Cmd As OleDbCommand = New OleDbCommand(Sql, ole_Conn)
             ' OleDb binds "?" placeholders by position, so parameters must be added in the order
             ' they appear in the SQL, with id last for the update.
@@ -152,6 +152,9 @@ Public Class VahyAdd
         Catch ex As Exception
             log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
             MsgBox(ex.Message, vbCritical, "Chyba")
+            ' The dialog stays open.
+            ole_Conn.Dispose()
+            Exit Sub
         End Try
 
         Me.DialogResult = Windows.Forms.DialogResult.OK

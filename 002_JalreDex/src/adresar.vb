@@ -112,8 +112,9 @@ Public Class adresar
         Dim SQL As String = "SELECT * FROM adresar"
         If (filter.Length > 0) Then
             ' The fields are joined with no separator, so a term can match across a boundary. An
-            ' ico ending in "12" followed by a dic starting "34" matches "1234".
-            SQL += " WHERE ico+dic+firma+adresa+poznamka+konto+cisuctu+telefon+telefon2+email+dodacia LIKE ?"
+            ' ico ending in "12" followed by a dic starting "34" matches "1234". & takes an empty
+            ' (null) field as empty text.
+            SQL += " WHERE ico&dic&firma&adresa&poznamka&konto&cisuctu&telefon&telefon2&email&dodacia LIKE ?"
         End If
 
         Dim SqlConn As OleDb.OleDbConnection
@@ -175,6 +176,7 @@ Public Class adresar
         ' -1 is passed instead of a row ID; the edit paths pass the selected ID.
         Dim form As JalreDex.adresaradd = New JalreDex.adresaradd(-1)
         form.ShowDialog()
+        form.Dispose()
         ' Reloading keeps the current filter.
         LoadData()
     End Sub
@@ -237,8 +239,7 @@ Public Class adresar
             filter = ""
             LoadData()
         Else
-            ' With apostrophes removed, a search for "O'Neil" runs as "ONeil".
-            filter = seachBox.Text.Replace("'", "")
+            filter = seachBox.Text
             LoadData()
         End If
     End Sub

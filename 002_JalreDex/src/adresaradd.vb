@@ -148,8 +148,8 @@ Public Class adresaradd
                 ' dialog was opened for.
                 sqlDotaz = sqlDotaz & " where id=" & puvID.Text.Trim()
             End If
+            Dim conn As New OleDbConnection(database.SqlConnStr)
             Try
-                Dim conn As New OleDbConnection(database.SqlConnStr)
                 Dim radek As Integer
                 conn.Open()
                 Dim transaction As OleDbTransaction = conn.BeginTransaction(IsolationLevel.ReadCommitted)
@@ -165,6 +165,9 @@ Public Class adresaradd
             Catch ex As Exception
                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                ' Closing the connection rolls back the transaction; the dialog stays open.
+                conn.Dispose()
+                Exit Sub
             End Try
             DialogResult = Windows.Forms.DialogResult.OK
         End If

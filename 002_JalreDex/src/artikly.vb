@@ -375,10 +375,10 @@ Public Class artikly
             sql += "?, " : pars.Add(stitek.Text)
             sql += "" & typean.SelectedIndex & ", "
             sql += "?, " : pars.Add(ean.Text)
-            ' The comma becomes a dot, so "12,5" is sent as "12.5".
-            sql += "?, " : pars.Add(cena.Text.Replace(",", "."))
+            ' Numbers go as on update: Val reads "12,5" as 12.5, and an empty box gives 0.
+            sql += "?, " : pars.Add(Val(cena.Text.Replace(",", ".")))
             sql += "?, " : pars.Add(mj.Text)
-            sql += "?, " : pars.Add(koef.Text)
+            sql += "?, " : pars.Add(Val(koef.Text.Replace(",", ".")))
             sql += "?, " : pars.Add(zmj.Text)
             sql += "?, " : pars.Add(trvanl.Text)
             sql += "?, " : pars.Add(slozeni.Text)
@@ -386,7 +386,7 @@ Public Class artikly
             sql += "?, " : pars.Add(poznamka2.Text)
             sql += "?, " : pars.Add(poznamka3.Text)
             sql += "" & kalibr & ", "
-            sql += "?, " : pars.Add(kalibhm.Text)
+            sql += "?, " : pars.Add(kalibhm.Text.Replace(",", "."))
             sql += "?, " : pars.Add(vbaleni.Text)
             sql += "?, " : pars.Add(ebuttcol.Text)
             sql += "" & sk(0) & ", "
@@ -395,7 +395,7 @@ Public Class artikly
             sql += "?, " : pars.Add(aNarozeno.Text)
             sql += "?, " : pars.Add(aPorazeno.Text)
             sql += "?, " : pars.Add(aVykrmeno.Text)
-            sql += "?, " : pars.Add(aTara.Text)
+            sql += "?, " : pars.Add(Val(aTara.Text.Replace(",", ".")))
             sql += "? " : pars.Add(printer)
 
             sql += ")"
@@ -436,8 +436,8 @@ Public Class artikly
 
         End If
 
+        Dim sqlconn As New OleDbConnection(database.SqlConnStr)
         Try
-            Dim sqlconn As New OleDbConnection(database.SqlConnStr)
             Dim aff As Integer
             sqlconn.Open()
             ' The single statement runs in its own transaction, which is committed only after
@@ -455,6 +455,9 @@ Public Class artikly
         Catch ex As Exception
             log.WriteLog(ex.Message + vbCr + vbCr + Environment.StackTrace)
             MsgBox(ex.Message, vbCritical, "Chyba")
+            ' Closing the connection rolls back the transaction; the dialog stays open.
+            sqlconn.Dispose()
+            Exit Sub
         End Try
 
         DialogResult = Windows.Forms.DialogResult.OK

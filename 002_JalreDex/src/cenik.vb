@@ -135,6 +135,8 @@ Public Class cenik
         ' text. Columns 0, 4 and 5 go through ToString, so a missing group from the LEFT JOIN
         ' shows as empty.
         Dim sSQL As String = "SELECT artikly.id, artikly.plu, iif(isnull(artikly.intid),"" "", artikly.intid) as intid, artikly.popis, skupiny.popis as skupina, artikly.cena, artikly.mj FROM artikly LEFT JOIN  skupiny ON artikly.ids=skupiny.ids "
+        ' The search text is looked for in the PLU, internal number and description.
+        If filter.Length > 0 Then sSQL += " WHERE artikly.plu&artikly.intid&artikly.popis LIKE ?"
 
         ' Sets only the initial order. Column clicks re-sort the loaded rows in memory without
         ' querying again.
@@ -148,6 +150,7 @@ Public Class cenik
 
         Dim dbConnection As New System.Data.OleDb.OleDbConnection(database.SqlConnStr)
         Dim dbCommand As New System.Data.OleDb.OleDbCommand(sSQL, dbConnection)
+        If filter.Length > 0 Then dbCommand.Parameters.AddWithValue("@filter", "%" + filter + "%")
         Try
             dbConnection.Open()
             Try
@@ -203,6 +206,7 @@ Public Class cenik
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         Dim m As New artikly(0)
         m.ShowDialog()
+        m.Dispose()
         Me.LoadData()
     End Sub
 
@@ -243,7 +247,7 @@ Public Class cenik
             Me.filter = ""
             LoadData()
         Else
-            Me.filter = Me.seachBox.Text.Replace("'", "")
+            Me.filter = Me.seachBox.Text
             LoadData()
         End If
     End Sub
@@ -271,6 +275,7 @@ Public Class cenik
             Catch ex As System.Exception
                 log.WriteLog(ex.Message + vbCr + vbCr + Environment.StackTrace)
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                dbConnection.Dispose()
             End Try
             ' Reloads even after a failed delete, so the list shows what the database holds.
             LoadData()

@@ -67,9 +67,9 @@ Public Class cenikadd
                         eTPoz2.Text = myReader.GetValue(15).ToString
                         eSloz.Text = myReader.GetValue(13).ToString
                         eQRText.Text = myReader.GetValue(27).ToString
-                        ' NumericUpDown.Value throws when the value is outside Minimum..Maximum.
-                        ' The designer leaves these at the defaults of 0..100, so a shelf life of
-                        ' 150 aborts the rest of the load.
+                        ' NumericUpDown.Value throws when the value is outside Minimum..Maximum
+                        ' (0..100 from the designer), so a longer stored shelf life raises Maximum.
+                        If myReader.GetInt32(25) > eTrvan.Maximum Then eTrvan.Maximum = myReader.GetInt32(25)
                         eTrvan.Value = myReader.GetInt32(25)
                         eAutoBC.Checked = (myReader.GetInt32(23) = 1)
                         ' Bar code type is matched by display text. Setting SelectedItem raises
@@ -179,10 +179,10 @@ Public Class cenikadd
     ''' bezDPH True derives the price with VAT from the net one, False the reverse. With rate 21,
     ''' net 100 gives 100/100*121 = 121, and 121 gives 121/121*100 = 100. Results are rounded to one
     ''' decimal with Math.Round's default to-even rule, so 0.25 becomes 0.2. A rate of 0 copies the
-    ''' text unchanged. CDbl throws on an empty or non-numeric box.
+    ''' text unchanged. An empty or non-numeric source box changes nothing.
     ''' </summary>
     Private Sub cNakTax(Optional ByVal bezDPH As Boolean = False)
-        If dphnak.Text <> "" Then
+        If dphnak.Text <> "" And IsNumeric(IIf(bezDPH, cenanbez.Text, cenans.Text)) Then
             If bezDPH Then
                 If CInt(dphnak.Text) = 0 Then
                     cenans.Text = cenanbez.Text
@@ -199,7 +199,7 @@ Public Class cenikadd
         End If
     End Sub
     Private Sub cProdTax(Optional ByVal bezDPH As Boolean = False)
-        If dphp.Text <> "" Then
+        If dphp.Text <> "" And IsNumeric(IIf(bezDPH, cenapbez.Text, cenaps.Text)) Then
             If bezDPH Then
                 If CInt(dphp.Text) = 0 Then
                     cenaps.Text = cenapbez.Text
@@ -215,11 +215,8 @@ Public Class cenikadd
             End If
         End If
     End Sub
-    ''' <summary>
-    ''' Unlike the other price helpers, this one also skips when cena1s is empty.
-    ''' </summary>
     Private Sub cP1Tax(Optional ByVal bezDPH As Boolean = False)
-        If dphp.Text <> "" And cena1s.Text <> "" Then
+        If dphp.Text <> "" And IsNumeric(IIf(bezDPH, cena1bez.Text, cena1s.Text)) Then
             If bezDPH Then
                 If CInt(dphp.Text) = 0 Then
                     cena1s.Text = cena1bez.Text
@@ -236,7 +233,7 @@ Public Class cenikadd
         End If
     End Sub
     Private Sub cP2Tax(Optional ByVal bezDPH As Boolean = False)
-        If dphp.Text <> "" Then
+        If dphp.Text <> "" And IsNumeric(IIf(bezDPH, cena2bez.Text, cena2s.Text)) Then
             If bezDPH Then
                 If CInt(dphp.Text) = 0 Then
                     cena2s.Text = cena2bez.Text
@@ -253,7 +250,7 @@ Public Class cenikadd
         End If
     End Sub
     Private Sub cP3Tax(Optional ByVal bezDPH As Boolean = False)
-        If dphp.Text <> "" Then
+        If dphp.Text <> "" And IsNumeric(IIf(bezDPH, cena3bez.Text, cena3s.Text)) Then
             If bezDPH Then
                 If CInt(dphp.Text) = 0 Then
                     cena3s.Text = cena3bez.Text
@@ -597,6 +594,21 @@ Public Class cenikadd
                 sqlParams.Add(ePozn.Text.Trim)
                 Sql += "idmj=?"
                 sqlParams.Add(emj.Text)
+                Sql += ",plu=?,sloz=?,tpozn1=?,tpozn2=?,norm=" & IIf(eNorm.Checked, "1", "0")
+                sqlParams.Add(ePLU.Text.Trim)
+                sqlParams.Add(eSloz.Text)
+                sqlParams.Add(eTPoz1.Text)
+                sqlParams.Add(eTPoz2.Text)
+                Sql += ",nvaha=?,tolerh=?,tolerp=?,atara=?,barcode=?"
+                sqlParams.Add(eNormVaha.Text.Replace(",", "."))
+                sqlParams.Add(eTolHmotVal.Text.Replace(",", "."))
+                sqlParams.Add(eTolProcVal.Text.Replace(",", "."))
+                sqlParams.Add(eTara.Text.Replace(",", "."))
+                sqlParams.Add(eBarCode.Text)
+                Sql += ",eandef=" & eE13Def.SelectedIndex & ",autobarcode=" & IIf(eAutoBC.Checked, "1", "0") & ",barcodetype=?"
+                sqlParams.Add(eBCType.Text)
+                Sql += ",trvanlivost=" & eTrvan.Value & ",qrtext=?"
+                sqlParams.Add(eQRText.Text)
                 ' A zero or empty colour adds nothing to the SET list, so the stored colour stays
                 ' as it was.
                 If bCol.Text.Length > 0 Then
@@ -608,9 +620,8 @@ Public Class cenikadd
                 ' PuvID holds column 0 of the row loaded in the constructor.
                 Sql += " where id=" & PuvID.Text.Trim
             End If
+            Dim mySconn As OleDbConnection = New OleDbConnection(database.SqlConnStr)
             Try
-
-                Dim mySconn As OleDbConnection = New OleDbConnection(database.SqlConnStr)
                 mySconn.Open()
 
                 Dim STrans As OleDbTransaction
@@ -633,6 +644,9 @@ Public Class cenikadd
             Catch ex As Exception
                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
                 MsgBox(ex.Message, 16, "Chyba")
+                ' Closing the connection rolls back the transaction; the dialog stays open.
+                mySconn.Dispose()
+                Exit Sub
             End Try
             Me.DialogResult = Windows.Forms.DialogResult.OK
         End If

@@ -8,9 +8,8 @@ Public Class log
 
         End If
         Try
-            ' Month and day are not zero-padded. For example, month 3 and day 5 end the name in
-            ' 35.txt. Each day's messages are appended to one file.
-            Dim objWriter As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Form1.AppStartupPath & "\log" & "\log-" & Now.Year & Now.Month & Now.Day & ".txt", True)
+            ' Each day's messages are appended to one file, named like log-20260305.txt.
+            Dim objWriter As System.IO.StreamWriter = My.Computer.FileSystem.OpenTextFileWriter(Form1.AppStartupPath & "\log" & "\log-" & Now.ToString("yyyyMMdd") & ".txt", True)
             objWriter.WriteLine("=============================")
             objWriter.WriteLine(Now.ToString)
             objWriter.WriteLine("=============================")

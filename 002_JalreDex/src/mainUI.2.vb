@@ -206,7 +206,8 @@ Partial Public Class mainUI
                         Dim ts() As String = input.Split(vbCr)
 
                         Me.Invoke(New VahaDelegate(AddressOf upAlibi), ts(0))
-                        input = ts(1)
+                        ' A reply cut before its CR carries no weight yet.
+                        input = If(ts.Length > 1, ts(1), "")
                         AlibiInput = False
                         ' The IsBusy check keeps a second alibi reply from starting
                         ' BackgroundWorker1 again.

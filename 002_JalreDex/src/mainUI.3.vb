@@ -42,15 +42,15 @@ Partial Public Class mainUI
                                 ' handed to upVaha keeps its own separator.
                                 If IsNumeric(nacteno.Trim.Replace(".", ",")) Then
                                     Me.Invoke(New VahaDelegate(AddressOf upVaha), nacteno)
-                                    MessageLabel.Text = ""
+                                    Me.Invoke(New MethodInvoker(Sub() MessageLabel.Text = ""))
                                 End If
                             Catch ex As Exception
 
                                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
                                 nacteno = ""
                             End Try
-                            readData = False
                         End If
+                        readData = False
                     Else
                         readData = False
                     End If
@@ -315,9 +315,9 @@ Partial Public Class mainUI
                         kr = 0
                     End If
                 Loop
-                ' The current page is always added. With no rows this gives one empty page, and a
-                ' count that fills the last page exactly leaves an empty page at the end.
-                buttonpages.Add(ar)
+                ' The current page is added unless it is empty after full pages. With no rows this
+                ' gives one empty page.
+                If ar.Count > 0 Or buttonpages.Count = 0 Then buttonpages.Add(ar)
                 reader.Close()
             Catch ex As Exception
                 ' Reader errors end up here, so the connection below is still closed.
@@ -406,7 +406,7 @@ Partial Public Class mainUI
                         kr = 0
                     End If
                 Loop
-                buttonpages.Add(ar)
+                If ar.Count > 0 Or buttonpages.Count = 0 Then buttonpages.Add(ar)
                 reader.Close()
             Catch ex As Exception
                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)

@@ -65,7 +65,7 @@ Partial Public Class mainUI
             If hmPal.Text <> "" Then
                 If IsNumeric(hmPal.Text.Replace(".", ",")) Then
                     If Not Double.TryParse(hmPal.Text.Replace(".", ","), hmpalt) Then
-                        hmkartt = 0
+                        hmpalt = 0
                     End If
                 End If
             End If
@@ -201,6 +201,7 @@ Partial Public Class mainUI
                             Updatetransaccion1.Dispose()
                         Catch ex As Exception
                             log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                            PrintFailed(ex, cnstockcom)
                         End Try
                         If Konfigurace.getKonf("saveSarze") = "A" Then
                             cnstockcom = New OleDbConnection(database.SqlConnStr)
@@ -222,6 +223,7 @@ Partial Public Class mainUI
                                 Updatetransaccion1.Dispose()
                             Catch ex As Exception
                                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                                cnstockcom.Dispose()
                             End Try
                         End If
                         If Konfigurace.getKonf("saveZeme") = "A" Then
@@ -246,6 +248,7 @@ Partial Public Class mainUI
                                 Updatetransaccion1.Dispose()
                             Catch ex As Exception
                                 log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                                cnstockcom.Dispose()
                             End Try
                         End If
                     End If
@@ -414,7 +417,7 @@ Vychod:
             Dim hmkartt As Double = 0
             Dim hmpalt As Double = 0
             ' An empty or unreadable carton weight prints nothing, and the panel is re-enabled.
-            If hmKart.Text <> "" Then
+            If hmKart.Text <> "" And aStitky IsNot Nothing Then
                 If IsNumeric(hmKart.Text.Replace(".", ",")) Then
                     If Double.TryParse(hmKart.Text.Replace(".", ","), hmkartt) Then
                         Dim ast As stitkyclass.stitek = aStitky.GetAStitek
@@ -476,14 +479,15 @@ Vychod:
                             cnstockcom.Close()
                             cnstockcom.Dispose()
                             Updatetransaccion1.Dispose()
+
+                            ' The carton totals reset once the label is printed. The pallet totals
+                            ' keep running.
+                            hmKart.Text = "0"
+                            mnKart.Text = "0"
                         Catch ex As Exception
                             log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                            PrintFailed(ex, cnstockcom)
                         End Try
-
-                        ' The carton totals reset even when printing failed and was only logged.
-                        ' The pallet totals keep running.
-                        hmKart.Text = "0"
-                        mnKart.Text = "0"
 
                     End If
                 End If

@@ -342,7 +342,7 @@ Partial Public Class mainUI
             Dim hBez As Double = 0
             Dim hKart As Double = 0
             Dim hPal As Double = 0
-            If hmPal.Text <> "" Then
+            If hmPal.Text <> "" And aStitky IsNot Nothing Then
                 If IsNumeric(hmPal.Text.Replace(".", ",")) Then
                     If Double.TryParse(hmPal.Text.Replace(".", ","), hPal) Then
                         ' The pallet label starts from the current label and replaces its weight,
@@ -363,8 +363,7 @@ Partial Public Class mainUI
                         aStitky = New stitkyclass(aSt)
                         ' stitky works as a print queue. The label row is saved, all rows are read
                         ' into the report, and then the whole table is cleared after printing. If
-                        ' an exception occurs, the delete is skipped and the rows are printed
-                        ' again with the next label.
+                        ' printing fails, the user is told and the rows are cleared all the same.
                         aStitky.SaveToDB(aSt)
                         Dim oledbConn As OleDbConnection = New OleDbConnection(database.SqlConnStr)
                         Try
@@ -394,13 +393,13 @@ Partial Public Class mainUI
                             oledbConn.Close()
                             oledbConn.Dispose()
                             MyTrans.Dispose()
+                            ' The pallet fields reset once the label is printed.
+                            hmPal.Text = "0"
+                            mnPal.Text = "0"
                         Catch ex As Exception
                             log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                            PrintFailed(ex, oledbConn)
                         End Try
-                        ' The pallet fields are reset even when printing failed, because the
-                        ' failure is caught above.
-                        hmPal.Text = "0"
-                        mnPal.Text = "0"
                     End If
                 End If
             End If
@@ -459,11 +458,27 @@ Partial Public Class mainUI
                     MyTrans.Dispose()
                 Catch ex As Exception
                     log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+                    PrintFailed(ex, oledbConn)
                 End Try
 
             End If
         End If
 
+    End Sub
+
+    ''' <summary>
+    ''' Tells the user that printing failed, and clears the label queue on the print's connection
+    ''' so that the next print does not repeat these labels. Closing the connection rolls back
+    ''' what it left open.
+    ''' </summary>
+    Private Sub PrintFailed(ByVal ex As Exception, ByVal conn As OleDbConnection)
+        MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+        Try
+            Dim clear As New OleDbCommand("delete from stitky", conn)
+            clear.ExecuteNonQuery()
+        Catch
+        End Try
+        conn.Dispose()
     End Sub
 
     Private Sub bSearch_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles bSearch.Click

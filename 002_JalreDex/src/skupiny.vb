@@ -134,8 +134,8 @@ Public Class skupiny
 
 
         If sSQL <> "" Then
+            Dim objConn As New OleDbConnection(database.ConnStr)
             Try
-                Dim objConn As New OleDbConnection(database.ConnStr)
                 Dim objCmd As OleDbCommand
                 objConn.Open()
                 Dim objTran As OleDbTransaction
@@ -148,13 +148,21 @@ Public Class skupiny
                 End If
                 Dim CountOfChanges As Integer
                 CountOfChanges = objCmd.ExecuteNonQuery()
+                ' A new group takes its id, so that the next save updates it.
+                If isNew Then
+                    objCmd.Parameters.Clear()
+                    objCmd.CommandText = "Select @@Identity"
+                    IdBox.Text = objCmd.ExecuteScalar()
+                End If
                 objTran.Commit()
+                isNew = False
                 objConn.Close()
                 objConn.Dispose()
                 objTran.Dispose()
             Catch ex As Exception
                 log.WriteLog(ex.Message & Chr(13) & Chr(13) & System.Environment.StackTrace)
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                objConn.Dispose()
             End Try
         End If
 
@@ -171,8 +179,8 @@ Public Class skupiny
             atemp = DataArray(ListBox1.SelectedIndex)
 
             Dim sSQL As String = "delete from skupiny where ids=" & atemp(0)
+            Dim objConn As New OleDbConnection(database.ConnStr)
             Try
-                Dim objConn As New OleDbConnection(database.ConnStr)
                 Dim objCmd As OleDbCommand
                 objConn.Open()
                 Dim objTran As OleDbTransaction
@@ -187,6 +195,7 @@ Public Class skupiny
             Catch ex As Exception
                 log.WriteLog(ex.Message & Chr(13) & Chr(13) & System.Environment.StackTrace)
                 MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+                objConn.Dispose()
             End Try
 
             Call LoadData()

@@ -286,8 +286,10 @@ Public Class stitkyclass
             ' The id is added only after the commit succeeded.
             printID.Add(newID)
         Catch ex As Exception
-            log.WriteLog(ex.Message & vbCr & vbCr & Environment.StackTrace)
+            log.WriteLog(ex.Message & vbCr & vbCr & ex.StackTrace)
             MsgBox(ex.Message, MsgBoxStyle.Critical, "Chyba")
+            ' Closing the connection rolls back the transaction.
+            If Connect IsNot Nothing Then Connect.Dispose()
         End Try
     End Sub
 End Class

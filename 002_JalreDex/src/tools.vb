@@ -178,13 +178,14 @@ Class tools
       Dim tmp As Integer
       '            //This is the typical EAN13 checksum algorithm, which uses
       '            //seperated sums which are then added together * 3
+      ' Even zero-based positions weigh 1 and odd ones weigh 3.
       For Index As Integer = 11 To 0 Step -1
         tmp = AscW(data(Index)) - 48
         If ((Index And 1) = 1) Then
-          Sum += tmp
+          Sum += (tmp * 3)
         Else
 
-          Sum += (tmp * 3)
+          Sum += tmp
         End If
       Next
       Dim mod10 As Integer = Sum Mod 10
@@ -198,8 +199,8 @@ Class tools
 
   Public Class MyButton : Inherits Button
 
-    Public Shared bgColor As String
-    Public Shared GroupId As Integer
+    Public bgColor As String
+    Public GroupId As Integer
     Public Sub New()
       GroupId = -1
       bgColor = ""

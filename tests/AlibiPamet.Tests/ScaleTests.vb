@@ -4,7 +4,7 @@ Imports AlibiPamet
 ''' <summary>AlibiPamet against the stand-in scale at the far end of its port.</summary>
 Public Class ScaleTests
     Private Shared Function Crc(ByVal text As String) As String
-        Return crcClass.CalcCRC(Encoding.ASCII.GetBytes(text), CByte(text.Length)).ToLower()
+        Return crcClass.CalcCRC(Encoding.ASCII.GetBytes(text), text.Length).ToLower()
     End Function
 
     ''' <summary>Records 1 and 150 as the scale stored them, and record 2 whose text was changed afterwards.</summary>
@@ -113,6 +113,27 @@ Public Class ScaleTests
             Finally
                 If Not program.HasExited Then program.Kill()
             End Try
+        End Using
+    End Sub
+
+    ''' <summary>Lines as showData hands them on: a long record, a stray one-letter line, a header with a blank line, a "###" marker, a header on the last line.</summary>
+    <Fact>
+    Public Sub ListTakesLongBlankAndMarkedRecordsAndALastHeader()
+        Dim longText = New String("A"c, 300)
+        Dim lines = {"#1/261215101500-" & Crc(longText), vbLf & longText, vbLf & "x", vbLf & "#2/261215101600-abcd", vbLf,
+                     vbLf & "#3/261215101700-0000", vbLf & "###", vbLf & "ST", vbLf & "##END", vbLf & "#4/261215101800-1234"}
+        Dim rows = Function(d As DataList) d.ListView1.Items.Cast(Of ListViewItem)().Select(Function(i) String.Join("|", i.SubItems.Cast(Of ListViewItem.ListViewSubItem)().Select(Function(s) s.Text.Trim()))).ToArray()
+        Using d As New DataList(lines)
+            d.Show()
+            Assert.Equal({"#1/261215101500|" & Crc(longText) & "|" & longText & "|" & Crc(longText) & "|OK", "#2/261215101600|abcd||ffff|!!",
+                          "#3/261215101700|0000|ST|" & Crc("ST") & "|!!"}, rows(d))
+            Dim listed = {"#1/261215101500|" & Crc(longText) & "|" & longText, "#2/261215101600|abcd|", "#3/261215101700|0000|ST"}
+            d.TextBox1.Text = "/26"
+            d.Button1.PerformClick()
+            Assert.Equal(listed, rows(d))
+            d.TextBox1.Text = ""
+            d.Button1.PerformClick()
+            Assert.Equal(listed, rows(d))
         End Using
     End Sub
 

@@ -11,6 +11,8 @@ Public Class CatalogueTests
                                             d.popis.Text = name
                                             d.bsave.PerformClick()
                                         Next
+                                        d.popis.Text = "Uzeniny 2"
+                                        d.bsave.PerformClick()
                                         d.ListBox1.SelectedIndex = 0
                                         d.popis.Text = "Drůbež"
                                         d.ebuttcol.Text = "-65536"
@@ -76,6 +78,45 @@ Public Class CatalogueTests
             Assert.Equal("1234|Kuře|Drůbež|99,5|14|S1|CZ|0,25|" & printer & "|/tmp/a.frx", loaded)
             Assert.Equal("1234|77|Kuře celé|Drůbež|99,5|kg", listed)
             Assert.Equal(0L, ui.Exec("select count(*) from artikly"))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub ArticleWithoutPriceOpensAgainAndUnsavedOneStaysOpen()
+        Using ui As New Ui(), f As New Form1()
+            f.Show()
+            ui.Exec("insert into skupiny (popis) values ('Maso')")
+            Dim values As String = Nothing, kept = False
+            ui.OnDialog(Of cenik)(Sub(c)
+                                      c.Button2.PerformClick()
+                                      c.Button2.PerformClick()
+                                      c.ListView1.Items(0).Selected = True
+                                      c.Button1.PerformClick()
+                                      c.Button2.PerformClick()
+                                      c.Button4.PerformClick()
+                                  End Sub)
+            ui.OnDialog(Of artikly)(Sub(a)
+                                        a.plu.Text = "1" : a.popis.Text = "Kuře" : a.cena.Text = "" : a.koef.Text = ""
+                                        a.bsave.PerformClick()
+                                    End Sub)
+            ui.OnDialog(Of artikly)(Sub(a)
+                                        a.plu.Text = "2" : a.popis.Text = "Vepřové"
+                                        a.bsave.PerformClick()
+                                    End Sub)
+            ui.OnDialog(Of artikly)(Sub(a)
+                                        values = a.cena.Text & "|" & a.koef.Text & "|" & a.trvanl.Text
+                                        a.Button4.PerformClick()
+                                    End Sub)
+            ui.OnDialog(Of artikly)(Sub(a)
+                                        a.plu.Text = "3" : a.popis.Text = "Hovězí"
+                                        Ui.WithoutDatabase(Sub() a.bsave.PerformClick())
+                                        kept = a.DialogResult = DialogResult.None
+                                        a.Button4.PerformClick()
+                                    End Sub)
+            f.CeníkToolStripMenuItem.PerformClick()
+            Assert.Equal("0|0|0", values)
+            Assert.True(kept)
+            Assert.Equal(2L, ui.Exec("select count(*) from artikly"))
         End Using
     End Sub
 
@@ -151,6 +192,29 @@ Public Class CatalogueTests
     End Sub
 
     <Fact>
+    Public Sub AddressWithoutNoteIsFoundAndUnsavedOneStaysOpen()
+        Using ui As New Ui(), f As New Form1()
+            f.Show()
+            ui.Exec("insert into adresar (ico, dic, firma, adresa, typ, platce, cena, sleva) values ('1', '2', 'Novák', 'Brno', 0, 0, 0, 0)")
+            Dim found = -1, kept = False
+            ui.OnDialog(Of adresar)(Sub(a)
+                                        a.seachBox.Text = "brno" : a.sButton.PerformClick() : found = a.ListView1.Items.Count
+                                        a.Button2.PerformClick()
+                                        a.Button4.PerformClick()
+                                    End Sub)
+            ui.OnDialog(Of adresaradd)(Sub(d)
+                                           d.eICO.Text = "3" : d.eDIC.Text = "4" : d.eJmeno.Text = "Dvořák" : d.eAdresa.Text = "Praha" : d.eOdberatel.Checked = True
+                                           Ui.WithoutDatabase(Sub() d.Button1.PerformClick())
+                                           kept = d.DialogResult = DialogResult.None
+                                           d.Button4.PerformClick()
+                                       End Sub)
+            f.AdresářToolStripMenuItem.PerformClick()
+            Assert.Equal(1, found)
+            Assert.True(kept)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub UnitsAreAddedEditedDeleted()
         Using ui As New Ui(), f As New Form1()
             f.Show()
@@ -199,9 +263,12 @@ Public Class CatalogueTests
                                      v.Button3.PerformClick()
                                      v.Button4.PerformClick()
                                  End Sub)
+            Dim kept = False
             ui.OnDialog(Of VahyAdd)(Sub(d)
                                         d.Button1.PerformClick()
                                         d.aPopis.Text = "Váha 1" : d.ComPortUpDown.Value = 3 : d.sProto.SelectedIndex = 1
+                                        Ui.WithoutDatabase(Sub() d.Button1.PerformClick())
+                                        kept = d.DialogResult = DialogResult.None
                                         d.Button1.PerformClick()
                                     End Sub)
             ui.OnDialog(Of VahyAdd)(Sub(d)
@@ -209,7 +276,9 @@ Public Class CatalogueTests
                 d.Button1.PerformClick()
             End Sub)
             f.VáhyToolStripMenuItem1.PerformClick()
-            Assert.Equal({"Popis musí být vyplněn", "Opravdu položku smazat ?"}, ui.Messages)
+            Assert.Equal("Popis musí být vyplněn", ui.Messages.First())
+            Assert.Equal("Opravdu položku smazat ?", ui.Messages.Last())
+            Assert.True(kept)
             Assert.Equal("Váha 1A|3|1", listed)
             Assert.Equal(0L, ui.Exec("select count(*) from vahy"))
         End Using

@@ -35,7 +35,10 @@ Public Class LabelTests
         Using ui As New Ui()
             Dim p = Start(ui, printer:="Etikety")
             p.Button1.PerformClick()
+            p.Button2.PerformClick()
+            p.Button3.PerformClick()
             Assert.Equal({"Vyberte nejprve položku"}, ui.Messages)
+            Assert.True(p.PanelButts.Enabled)
             Choose(p)
             Assert.Equal({"Kuře", "S1", "CZ", "SK", "AT", "0,25"}, {p.PolozkaName.Text, p.aSarze.Text, p.aNarozeno.Text, p.Fattened.Text, p.aPorazeno.Text, p.Tare.Text})
             PrintItem(p, "1,5")
@@ -90,6 +93,25 @@ Public Class LabelTests
             Dim labels = ui.Printed("default").Split({"----" & vbLf}, StringSplitOptions.RemoveEmptyEntries)
             Assert.Equal(2, labels.Length)
             Assert.Equal(labels(0), labels(1))
+        End Using
+    End Sub
+
+    <Fact>
+    Public Sub FailedPrintsAreReportedKeepCartonTotalsAndAreNotRepeated()
+        Using ui As New Ui()
+            Dim p = Start(ui)
+            ui.Exec("insert into config (cid, cval) values ('baPrinter', 'missing/printer'); update config set cval = 'missing/printer' where cid = 'kaPrinter'")
+            Choose(p)
+            PrintItem(p, "1,5")
+            p.Button2.PerformClick()
+            Assert.Equal(2, ui.Messages.Count)
+            Assert.Equal(0L, ui.Exec("select count(*) from stitky"))
+            Assert.Equal({"1,25", "1"}, {p.hmKart.Text, p.mnKart.Text})
+            ui.Exec("delete from config where cid = 'baPrinter'; update config set cval = 'Karton' where cid = 'kaPrinter'")
+            PrintItem(p, "2,25")
+            Assert.Equal({"Netto: 2 kg  Kusů: 1"}, ui.Printed("default").Split(vbLf(0)).Where(Function(l) l.StartsWith("Netto")))
+            p.Button2.PerformClick()
+            Assert.Contains("Netto: 3,25 kg  Kusů: 2", ui.Printed("Karton"))
         End Using
     End Sub
 
@@ -228,21 +250,6 @@ Public Class LabelTests
             p.Button3.PerformClick()
             Assert.Equal(3, ui.Printed("default").Split({"EAN: 8594001234567" & vbLf}, StringSplitOptions.None).Length - 1)
             Assert.Contains("EAN: 8594001234567" & vbLf, ui.Printed("Karton"))
-        End Using
-    End Sub
-
-    <Fact>
-    Public Sub QueuedLabelsKeepDecimals()
-        Using ui As New Ui()
-            Dim p = Start(ui)
-            ui.Exec("insert into config (cid, cval) values ('baPrinter', 'missing/printer')")
-            Choose(p)
-            PrintItem(p, "2,25")
-            ui.Exec("delete from config where cid = 'baPrinter'")
-            PrintItem(p, "1,5")
-            Dim labels = ui.Printed("default")
-            Assert.Contains("Netto: 2 kg", labels)
-            Assert.Contains("Netto: 1,25 kg", labels)
         End Using
     End Sub
 

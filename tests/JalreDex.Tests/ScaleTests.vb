@@ -65,6 +65,17 @@ Public Class ScaleTests
     End Sub
 
     <Fact>
+    Public Sub AlibiReplyCutBeforeItsWeightIsShown()
+        Using ui As New Ui()
+            Dim p = Start(ui, 3, "WriteAlibi=A")
+            WaitForWeight(p, "1.250", "ST")
+            GetType(mainUI).GetField("AlibiInput", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).SetValue(p, True)
+            p.SerialPort.Arrive("#7-abcd")
+            Assert.Equal("#7-abcd", p.alibiText.Text)
+        End Using
+    End Sub
+
+    <Fact>
     Public Sub AutomaticPrintingPrintsEachNewStableLoadOnce()
         Using ui As New Ui()
             Dim p = Start(ui, 3, "autoTisk=A", "autoTime=1", "autoMin=0,1", "autoProc=0")

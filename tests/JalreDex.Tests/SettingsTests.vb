@@ -35,4 +35,13 @@ Public Class SettingsTests
             End Using
         End Using
     End Sub
+
+    <Fact>
+    Public Sub DefinitionWithoutSpacesKeepsEveryField()
+        Dim file = IO.Path.GetTempFileName()
+        IO.File.WriteAllText(file, "<Root><DEFINITION>Štítek</DEFINITION><Field><NAME>a</NAME><TAG>b</TAG></Field><Field><NAME>c</NAME><TAG>d</TAG></Field></Root>")
+        Dim def = Definitions.getDefinition(file)
+        Assert.Equal("Štítek", def(0))
+        Assert.Equal({"a|b", "c|d"}, CType(def(1), ArrayList).Cast(Of ArrayList)().Select(Function(i) i(0) & "|" & i(1)))
+    End Sub
 End Class

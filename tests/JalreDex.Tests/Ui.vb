@@ -25,6 +25,17 @@ Public Class Ui
         MyBase.Dispose()
     End Sub
 
+    ''' <summary>Runs the action while the database file cannot be opened.</summary>
+    Public Shared Sub WithoutDatabase(ByVal act As Action)
+        Dim good = database.ConnStr
+        database.ConnStr = good & ".missing"
+        Try
+            act()
+        Finally
+            database.ConnStr = good
+        End Try
+    End Sub
+
     ''' <summary>What the report stand-in printed to the printer, or "" when nothing.</summary>
     Public Shared Function Printed(ByVal printer As String) As String
         Dim file = IO.Path.Combine(FastReport.Report.PrintFolder, printer & ".txt")
