@@ -22,7 +22,7 @@ Public Class SerialPorts
     Private readWin As Reading
 
 
-    Private Sub Form1_Load(sender As Object, e As EventArgs) Handles MyBase.Load
+    Private Sub SerialPorts_Load(sender As Object, e As EventArgs) Handles MyBase.Load
         appCRC.Text = CRC32.GetCRC32(Application.ExecutablePath)
 
 
@@ -122,7 +122,7 @@ Public Class SerialPorts
     End Sub
 
 
-    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles OpenButt.Click
+    Private Sub OpenButt_Click(sender As Object, e As EventArgs) Handles OpenButt.Click
 
         Dim selectedPort As String = SP.Text
 
@@ -170,7 +170,7 @@ Public Class SerialPorts
     End Sub
 
 
-    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles CloseButt.Click
+    Private Sub CloseButt_Click(sender As Object, e As EventArgs) Handles CloseButt.Click
 
         Try
             ComPort.Close()
@@ -239,8 +239,7 @@ Public Class SerialPorts
         Me.ResumeLayout()
         output.Text &= vbCrLf & "Zobrazení dat ...."
 
-        ' On a String, Count gives the number of characters.
-        If LogData.Count > 0 Then
+        If LogData.Length > 0 Then
             Dim lw As New DataList(showlines)
             lw.ShowDialog()
         End If
@@ -285,7 +284,7 @@ Public Class SerialPorts
 
     End Sub
 
-    Private Sub Button1_Click_1(sender As Object, e As EventArgs) Handles Button1.Click
+    Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         DataReader = True
         readWin = New Reading()
         readWin.Show()
@@ -319,7 +318,7 @@ Public Class SerialPorts
 
     End Sub
 
-    Private Sub Button3_Click_1(sender As Object, e As EventArgs) Handles Button3.Click
+    Private Sub Button3_Click(sender As Object, e As EventArgs) Handles Button3.Click
         readWin = New Reading()
         readWin.Show()
         DataReader = True
