@@ -7,7 +7,6 @@ Public Class DataList
         InitializeComponent()
         inData = data
     End Sub
-    Dim veta As ArrayList
     ''' <summary>
     ''' Pairs each header with the next line not starting with "#" and rechecks that line's CRC.
     ''' </summary>
@@ -18,31 +17,31 @@ Public Class DataList
                 If Not tmp.Trim().StartsWith("##") Then
                     If tmp.Trim().StartsWith("#") Then
                         ' Splits at the first dash only: "#12-ab-3" gives "#12" and "ab-3".
-                        Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
-                        Dim tryCnt As Boolean = True
-                        Dim tryCnt2 As Integer = 0
+                        Dim header As String() = tmp.Split(New Char() {"-"c}, 2)
+                        Dim searching As Boolean = True
+                        Dim markersSkipped As Integer = 0
                         ' A header on the last line, or followed only by "#" lines, lists nothing.
-                        Do While tryCnt And r < inData.Length - 1
+                        Do While searching And r < inData.Length - 1
                             r += 1
-                            Dim ins As String = inData(r)
-                            If Not ins.Trim().StartsWith("#") Then
+                            Dim command As String = inData(r)
+                            If Not command.Trim().StartsWith("#") Then
                                 ' LF is removed before "@@" becomes CRLF, else the inserted line
                                 ' breaks would lose their LF.
-                                ins = ins.Replace(vbLf, "").Replace("@@", vbCrLf)
-                                Dim ff() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(ins)
-                                Dim crc As String = crcClass.CalcCRC(ff, ff.Length)
+                                command = command.Replace(vbLf, "").Replace("@@", vbCrLf)
+                                Dim bytes() As Byte = System.Text.ASCIIEncoding.ASCII.GetBytes(command)
+                                Dim crc As String = crcClass.CalcCRC(bytes, bytes.Length)
                                 ' Only the recomputed CRC is lowercased, so a stored uppercase CRC
                                 ' shows "!!".
-                                ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins, crc.ToLower(), CStr(IIf(crc.ToLower() <> val(1), "!!", "OK"))}))
-                                tryCnt = False
+                                ListView1.Items.Add(New ListViewItem(New String() {header(0), header(1), command, crc.ToLower(), CStr(IIf(crc.ToLower() <> header(1), "!!", "OK"))}))
+                                searching = False
                             Else
                                 ' One "#" line after a header is skipped; at a second, r steps
                                 ' back so the outer loop reads it as a new header.
-                                If tryCnt2 = 0 Then
-                                    tryCnt2 += 1
+                                If markersSkipped = 0 Then
+                                    markersSkipped += 1
                                 Else
                                     r = r - 1
-                                    tryCnt = False
+                                    searching = False
                                 End If
                             End If
                         Loop
@@ -62,16 +61,16 @@ Public Class DataList
                 If tmp.Trim().Length > 0 Then
                     If Not tmp.Trim().StartsWith("##") Then
                         If tmp.Trim().StartsWith("#") Then
-                            Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
+                            Dim header As String() = tmp.Split(New Char() {"-"c}, 2)
                             ' "#" marker lines after the header are skipped, as on load.
                             Do
                                 r += 1
                             Loop While r < inData.Length - 1 AndAlso inData(r).Trim().StartsWith("#")
                             If r >= inData.Length Then Exit For
-                            Dim izm As String = inData(r)
-                            If (val(0).IndexOf(TextBox1.Text) >= 0) Then
+                            Dim command As String = inData(r)
+                            If (header(0).IndexOf(TextBox1.Text) >= 0) Then
                                 ' Filtered rows leave the check columns empty.
-                                ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), izm}))
+                                ListView1.Items.Add(New ListViewItem(New String() {header(0), header(1), command}))
                             End If
                         End If
                     End If
@@ -83,15 +82,15 @@ Public Class DataList
                 If tmp.Trim().Length > 0 Then
                     If Not tmp.Trim().StartsWith("##") Then
                         If tmp.Trim().StartsWith("#") Then
-                            Dim val As String() = tmp.Split(New Char() {"-"c}, 2)
-                            Dim tryCnt As Boolean = True
-                            Do While tryCnt And r < inData.Length - 1
+                            Dim header As String() = tmp.Split(New Char() {"-"c}, 2)
+                            Dim searching As Boolean = True
+                            Do While searching And r < inData.Length - 1
                                 r += 1
-                                Dim ins As String = inData(r)
+                                Dim command As String = inData(r)
                                 ' "#" lines before the command are skipped, as on load.
-                                If Not ins.Trim().StartsWith("#") Then
-                                    ListView1.Items.Add(New ListViewItem(New String() {val(0), val(1), ins}))
-                                    tryCnt = False
+                                If Not command.Trim().StartsWith("#") Then
+                                    ListView1.Items.Add(New ListViewItem(New String() {header(0), header(1), command}))
+                                    searching = False
                                 End If
                             Loop
                         End If
