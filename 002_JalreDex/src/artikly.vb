@@ -311,7 +311,7 @@ Public Class artikly
         End If
     End Sub
 
-    Private Sub TextBox1_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles kalibhm.KeyPress
+    Private Sub kalibhm_KeyPress(ByVal sender As Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles kalibhm.KeyPress
         If Char.IsDigit(e.KeyChar) = False And Char.IsControl(e.KeyChar) = False And e.KeyChar <> "." Then
             e.Handled = True
         End If

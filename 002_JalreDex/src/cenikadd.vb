@@ -677,7 +677,7 @@ Public Class cenikadd
     ''' Auto generation clears any manual code and locks the box; unchecking does not restore the
     ''' cleared text.
     ''' </summary>
-    Private Sub CheckBox2_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eAutoBC.CheckedChanged
+    Private Sub eAutoBC_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles eAutoBC.CheckedChanged
         If eAutoBC.Checked Then
             eBarCode.Text = ""
             eBarCode.ReadOnly = True

@@ -8,7 +8,7 @@ Partial Public Class mainUI
     ''' <summary>
     '''  Načítání dat z COMu
     ''' </summary>
-    Private Sub BW1_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DataWorker.DoWork
+    Private Sub DataWorker_DoWork(ByVal sender As Object, ByVal e As System.ComponentModel.DoWorkEventArgs) Handles DataWorker.DoWork
         ' Runs on the background worker, so every control update goes through Invoke. The "Proto"
         ' setting picks one of five line formats, 0 to 4. Any other value ignores the line. Lines
         ' of 12 characters or fewer are ignored in every format.

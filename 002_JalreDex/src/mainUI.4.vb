@@ -513,7 +513,7 @@ Vychod:
         End If
     End Sub
 
-    Private Sub tara_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.Enter
+    Private Sub Tare_Enter(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.Enter
         selectedTB = CType(sender, TextBox)
         Keyboard.defTextBox = CType(sender, TextBox)
     End Sub
@@ -523,7 +523,7 @@ Vychod:
         Keyboard.defTextBox = CType(sender, TextBox)
 
     End Sub
-    Private Sub tara_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.TextChanged, hmotnost.TextChanged
+    Private Sub Tare_TextChanged(ByVal sender As Object, ByVal e As System.EventArgs) Handles Tare.TextChanged, hmotnost.TextChanged
         If IsNumeric(Tare.Text.Replace(".", ",")) And IsNumeric(hmotnost.Text.Replace(".", ",")) Then
             hmnetto.Text = CDbl(hmotnost.Text.Replace(".", ",")) - CDbl(Tare.Text.Replace(".", ","))
         End If
@@ -535,7 +535,7 @@ Vychod:
             hmnetto.Text = "0"
         End If
     End Sub
-    Private Sub bGrp_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupButton.Click
+    Private Sub GroupButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles GroupButton.Click
         MessageLabel.Text = ""
         PolozkaName.Text = "Vyberte skupinu"
         hledej.Text = ""

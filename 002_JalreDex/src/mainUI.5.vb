@@ -530,7 +530,7 @@ Partial Public Class mainUI
 
     End Sub
 
-    Private Sub bFwd_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ForwardButton.Click
+    Private Sub ForwardButton_Click(ByVal sender As Object, ByVal e As System.EventArgs) Handles ForwardButton.Click
         If aPage <> buttonpages.Count Then
             aPage += 1
             bBack.Enabled = True
@@ -589,18 +589,18 @@ Partial Public Class mainUI
 
     End Sub
 
-    Private Sub Button10_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles taraButt.Click
+    Private Sub taraButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles taraButt.Click
         ' This sends the tare command to the scale, terminated by CR LF.
         SerialPort.Write("T" & vbCrLf)
     End Sub
 
-    Private Sub Button4_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zeroButt.Click
+    Private Sub zeroButt_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles zeroButt.Click
         ' This sends the zero command to the scale, terminated by CR LF.
         SerialPort.Write("Z" & vbCrLf)
     End Sub
 
 
-    Private Sub CheckBox1_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chDatspo.CheckedChanged
+    Private Sub chDatspo_CheckedChanged(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles chDatspo.CheckedChanged
 
     End Sub
 

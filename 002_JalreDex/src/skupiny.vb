@@ -1,7 +1,7 @@
 Imports System.Data.OleDb
 Public Class skupiny
     ' Call the "ColorDialog" to pick a color and set "FullOpen" to "True".
-    Private Sub bcol_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorLabel.Click
+    Private Sub ColorLabel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles ColorLabel.Click
         Dim MyDialog As New ColorDialog()
         ' Shows the custom color part of the dialog.
         MyDialog.FullOpen = True
@@ -108,7 +108,7 @@ Public Class skupiny
 
     Private isNew As Boolean = True
 
-    Private Sub badd_Click(sender As System.Object, e As System.EventArgs) Handles AddButton.Click
+    Private Sub AddButton_Click(sender As System.Object, e As System.EventArgs) Handles AddButton.Click
         isNew = True
         ' isNew, not this -1, decides that bsave inserts a row.
         IdBox.Text = -1
