@@ -238,7 +238,7 @@ Partial Public Class mainUI
         iksl = 0
         iksp = 80
         iksr = 72
-        labsize = New Size(80, 72)
+        labsize = New Size(iksp, iksr)
         ' Buttons are 80 by 72 pixels, and the columns and rows come from the panel size,
         ' truncated. A 500 by 300 panel gives 6 columns and 4 rows, which is 24 buttons per page.
         iksc = CType(Math.Truncate(StatusPanel.Width / iksp), Int32)
@@ -354,7 +354,7 @@ Partial Public Class mainUI
         iksl = 0
         iksp = 80
         iksr = 72
-        labsize = New Size(80, 72)
+        labsize = New Size(iksp, iksr)
         iksc = CType(Math.Truncate(StatusPanel.Width / iksp), Int32)
         pocetobr = CType(Math.Truncate(StatusPanel.Height / iksr), Int32)
         pocetbutt = iksc * pocetobr
