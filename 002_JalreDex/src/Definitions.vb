@@ -5,10 +5,10 @@ Friend Class Definitions
     ''' when that element is absent, and a list with one entry per Field.
     ''' </summary>
     Public Shared Function getDefinition(ByVal defFile As String) As ArrayList
-        Dim Pocet As String
+        Dim defName As String
         Dim defItem As ArrayList
         Dim defList As New ArrayList
-        pocet = defFile
+        defName = defFile
         Dim reader As XmlReader
         Dim varList As New ArrayList
         reader = New XmlTextReader(defFile)
@@ -21,7 +21,7 @@ Friend Class Definitions
                 Case XmlNodeType.Element
                     Select Case reader.Name
                         Case "DEFINITION"
-                            pocet = reader.ReadInnerXml.ToString : moved = True
+                            defName = reader.ReadInnerXml.ToString : moved = True
                         Case "Field"
                             defItem = New ArrayList
                         Case "NAME"
@@ -41,7 +41,7 @@ Friend Class Definitions
         End While
         reader.Close()
 
-        varList.Add(pocet)
+        varList.Add(defName)
         varList.Add(defList)
         Return varList
     End Function
