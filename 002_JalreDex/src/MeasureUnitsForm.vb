@@ -83,9 +83,9 @@ Public Class MeasureUnitsForm
     Private Sub Button2_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button2.Click
         ' An empty code opens mjadd for a new unit. The list is reloaded after the dialog closes,
         ' whatever its result.
-        Dim oddiloger As New mjadd("")
-        oddiloger.ShowDialog()
-        oddiloger.Dispose()
+        Dim dialog As New mjadd("")
+        dialog.ShowDialog()
+        dialog.Dispose()
         LoadData()
     End Sub
 
@@ -97,9 +97,9 @@ Public Class MeasureUnitsForm
         If Me.ListView1.SelectedItems.Count > 0 Then
             ' Column 0 holds the unit code, which mjadd receives to edit that unit.
             Dim MyText As String = Me.ListView1.Items(Me.ListView1.SelectedItems(0).Index).SubItems(0).Text
-            Dim oddiloger As New mjadd(MyText)
-            oddiloger.ShowDialog()
-            oddiloger.Dispose()
+            Dim dialog As New mjadd(MyText)
+            dialog.ShowDialog()
+            dialog.Dispose()
             LoadData()
         Else
             MsgBox("Vyberte položku ze seznamu", MsgBoxStyle.Information, "Oprava")
@@ -122,9 +122,9 @@ Public Class MeasureUnitsForm
     Private Sub Button1_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Button1.Click
         If Me.ListView1.SelectedItems.Count > 0 Then
             Dim MyText As String = Me.ListView1.Items(Me.ListView1.SelectedItems(0).Index).SubItems(0).Text
-            Dim oddiloger As New mjadd(MyText)
-            oddiloger.ShowDialog()
-            oddiloger.Dispose()
+            Dim dialog As New mjadd(MyText)
+            dialog.ShowDialog()
+            dialog.Dispose()
             LoadData()
         End If
     End Sub
@@ -149,7 +149,7 @@ Public Class MeasureUnitsForm
 
                     Dim cmd As New OleDbCommand(command, conn, trans)
                     cmd.Parameters.AddWithValue("@idmj", Myparm)
-                    Dim xyz As Int32 = cmd.ExecuteNonQuery()
+                    cmd.ExecuteNonQuery()
                     trans.Commit()
                     conn.Close()
                     conn.Dispose()

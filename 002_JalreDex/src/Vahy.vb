@@ -104,7 +104,7 @@ Public Class Vahy
           ' matching.
           SQLcommand.Parameters.AddWithValue("@id", CInt(_id))
           dbConnection.Open()
-          Dim reader As Integer = SQLcommand.ExecuteNonQuery()
+          SQLcommand.ExecuteNonQuery()
           dbConnection.Close()
           dbConnection.Dispose()
         Catch ex As Exception
