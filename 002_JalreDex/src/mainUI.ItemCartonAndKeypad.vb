@@ -148,7 +148,7 @@ Partial Public Class mainUI
                             ast.cena = 0
                         End Try
                         aStitky = New stitkyclass(ast)
-                        'Tisk pøes Fastreport
+                        'Tisk přes Fastreport
                         aStitky.SaveToDB(ast)
                         Dim cnstockcom As New OleDbConnection(database.SqlConnStr)
                         Try
@@ -157,11 +157,11 @@ Partial Public Class mainUI
                             dsstockcom = New DataSet
                             'Adapter, kterým se naplní tabulky
                             Dim dastockcom As OleDbDataAdapter
-                            'Naplnìní DA
+                            'Naplnění DA
                             dastockcom = New OleDbDataAdapter("SELECT stitky.*, sarze&narozeno&Format(hmot, '00') as BarCodeText FROM stitky", cnstockcom)
 
 
-                            'Naplnìní tabulek do DS
+                            'Naplnění tabulek do DS
                             dastockcom.Fill(dsstockcom, "stitky")
 
                             Dim tis_sk As New Report
@@ -171,7 +171,7 @@ Partial Public Class mainUI
                             tis_sk.GetDataSource("stitky").Enabled = True
                             ' One click prints one copy; larger counts set the copy count.
                             If ClickCount > 1 Then
-                                tis_sk.PrintSettings.Copies = Short.Parse(CStr(ClickCount))
+                                tis_sk.PrintSettings.Copies = CShort(ClickCount)
                             End If
                             ' A per-label printer set in tiskarna overrides the configured one.
                             ' With neither set, ShowDialog keeps its default.
@@ -186,7 +186,7 @@ Partial Public Class mainUI
                             tis_sk.Prepare(True)
                             tis_sk.PrintPrepared()
 
-                            'Promìnné k mazání dat v tabulkách
+                            'Proměnné k mazání dat v tabulkách
                             Dim saSQL As String = "delete from stitky"
                             ' The delete runs on the same connection as the fill, in its own
                             ' committed transaction.
@@ -444,11 +444,11 @@ Vychod:
                             dsstockcom = New DataSet
                             'Adapter, kterým se naplní tabulky
                             Dim dastockcom As OleDbDataAdapter
-                            'Naplnìní DA
+                            'Naplnění DA
                             dastockcom = New OleDbDataAdapter("SELECT stitky.*, sarze&narozeno&Format(hmot, '00') as BarCodeText FROM stitky", cnstockcom)
 
 
-                            'Naplnìní tabulek do DS
+                            'Naplnění tabulek do DS
                             dastockcom.Fill(dsstockcom, "stitky")
 
                             Dim tis_sk As New Report
@@ -468,7 +468,7 @@ Vychod:
                             End If
                             tis_sk.PrintPrepared()
 
-                            'Promìnné k mazání dat v tabulkách
+                            'Proměnné k mazání dat v tabulkách
                             Dim saSQL As String = "delete from stitky"
                             Dim CmdUpdateStockCom As OleDbCommand
                             Dim Updatetransaccion1 As OleDbTransaction
